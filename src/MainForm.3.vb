@@ -18,11 +18,6 @@ Partial Public Class MainForm
 
 #Region "WCL External Class"
 
-    ''' <summary>
-    ''' Connect_Devices reads this file. It deletes it when none of channels 1 to 6 ends up in a
-    ''' state other than Off.
-    ''' </summary>
-    Public Const bluetoothDataFile = Chr(46) & Chr(92) & "bluetooth_data"
 
     Public WithEvents Discovery As wcl.wclBluetoothDiscovery
 

@@ -72,11 +72,10 @@ Partial Public Class MainForm
     Public Const languageFile As String = ".\Language"
     Public Const configFile As String = ".\config"
     ''' <summary>
-    ''' Arrays declared without bounds are Nothing until they are ReDim'd or assigned. Indexing them
-    ''' before that throws NullReferenceException.
+    ''' Sized here: devices 0 to MaxClients (channels 1 to 6) and texts 0 to MaxTranslations.
     ''' </summary>
-    Public myDevicesInfo() As deviceInfo
-    Public language() As languageInfo
+    Public myDevicesInfo(MaxClients) As deviceInfo
+    Public language(MaxTranslations) As languageInfo
     Public configuration As configInfo
 
 
@@ -120,11 +119,10 @@ Partial Public Class MainForm
     Public Reading As Integer
     Public AvgReading As Integer
     ''' <summary>
-    ''' Like myDevicesInfo, val and AvgVal are Nothing until sized. Code that reads them must run
-    ''' after they are allocated.
+    ''' val holds readings 1 to SampleCount and AvgVal readings 1 to AvgSampleCount.
     ''' </summary>
-    Public val() As Integer
-    Public AvgVal() As Integer
+    Public val(SampleCount) As Integer
+    Public AvgVal(AvgSampleCount) As Integer
 
     Public MessagePause As String
 
@@ -134,6 +132,6 @@ Partial Public Class MainForm
     Public ConnectedAudioDevices As Boolean
 
     ' Spectrum Data
-    Public waterfallArray() As Double
+    Public waterfallArray(512) As Double
     Public spectrum As Integer
 End Class

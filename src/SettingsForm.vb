@@ -181,9 +181,9 @@ Public Class SettingsForm
 
     Private Sub ButtonCal_Click(sender As Object, e As EventArgs) Handles ButtonCal.Click
         ' Settings closes before calibration opens. ShowDialog does not return until the
-        ' calibration window closes.
+        ' calibration window (the equalizer) closes.
         Me.Close()
-        CalibrationForm.ShowDialog(Me)
+        EqualizerForm.ShowDialog(Me)
     End Sub
 
     Private Sub ButtonFactoryReset_Click(sender As Object, e As EventArgs) Handles ButtonFactoryReset.Click

@@ -1,0 +1,6 @@
+''' <summary>
+''' Shown by MyApplication while MainForm loads: the splash image alone.
+''' </summary>
+Public NotInheritable Class SplashScreen
+
+End Class
