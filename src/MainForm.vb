@@ -79,7 +79,7 @@ Partial Public Class MainForm
     Public configuration As configInfo
 
 
-    Public player As libZPlay.ZPlay
+    Public player As New libZPlay.ZPlay
 
     Public Recordplayer As libZPlay.ZPlay
     Public LeftVolume As Integer

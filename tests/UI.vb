@@ -24,17 +24,21 @@ Public Module UI
             t.Start()
             ready.WaitOne()
         End If
-        Dim failure As Exception = Nothing
-        marshal.Invoke(Sub()
-                           Try
-                               NewWorkFolder()
-                               action()
-                           Catch ex As Exception
-                               failure = ex
-                           Finally
-                               answers.Clear()
-                           End Try
-                       End Sub)
+        failure = Nothing
+        Dim done = marshal.BeginInvoke(Sub()
+                                           Try
+                                               NewWorkFolder()
+                                               action()
+                                               If steps.Count > 0 AndAlso failure Is Nothing Then failure = New Exception("a dialog the test waited for never opened")
+                                           Catch ex As Exception
+                                               If failure Is Nothing Then failure = ex
+                                           Finally
+                                               steps.Clear()
+                                               Shown.Clear()
+                                           End Try
+                                       End Sub)
+        ' A dialog nobody answers would hang every test after it.
+        If Not done.AsyncWaitHandle.WaitOne(120000) Then Console.Error.WriteLine("test hung on an open dialog") : Environment.Exit(2)
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
@@ -55,49 +59,84 @@ Public Module UI
 
     ''' <summary>The program's default instance of a form, as its own code reaches it (My.Forms).</summary>
     Public Function Form(Of T As Form)() As T
-        Dim project = GetType(ObbeLia.MainForm).Assembly.GetType("ObbeLia.My.MyProject")
-        Dim forms = project.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Return CType(forms.GetType().GetProperty(GetType(T).Name).GetValue(forms), T)
+        Return CType(FormsProperty(GetType(T).Name).GetValue(MyForms()), T)
     End Function
 
     ''' <summary>Drops the program's form instances, so the next test starts the program anew.</summary>
     Public Sub Reset()
-        Dim project = GetType(ObbeLia.MainForm).Assembly.GetType("ObbeLia.My.MyProject")
-        Dim forms = project.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        For Each p In forms.GetType().GetProperties()
-            If GetType(Form).IsAssignableFrom(p.PropertyType) Then p.SetValue(forms, Nothing)
+        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot marshal).ToList()
+            f.Dispose()
+        Next
+        For Each p In MyForms().GetType().GetProperties().Where(Function(x) GetType(Form).IsAssignableFrom(x.PropertyType))
+            p.SetValue(MyForms(), Nothing)
         Next
     End Sub
 
-    ' Answers for the dialogs that open next, in order: the caption of the button to press, or
-    ' for an input box the text to enter ("" presses Cancel). Each answered dialog's text is kept.
-    Private ReadOnly answers As New Queue(Of String)
+    Private Function MyForms() As Object
+        Dim project = GetType(ObbeLia.MainForm).Assembly.GetType("ObbeLia.My.MyProject")
+        Return project.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+    End Function
+
+    Private Function FormsProperty(name As String) As PropertyInfo
+        Return MyForms().GetType().GetProperty(name)
+    End Function
+
+    ''' <summary>Clicks a control the way a user does.</summary>
+    Public Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ' What to do with the dialogs that open next, in order: each step matches an open form and acts on it.
+    Private ReadOnly steps As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
+    Private failure As Exception
+    ' The text of each message or input box answered, in order.
     Public ReadOnly Shown As New List(Of String)
     Private WithEvents answerTimer As New System.Windows.Forms.Timer With {.Interval = 50}
 
+    ''' <summary>Answers the next message or input boxes: a button's caption, or the text for an input box ("" presses Cancel).</summary>
     Public Sub Answer(ParamArray buttons As String())
         For Each b In buttons
-            answers.Enqueue(b)
+            Dim answer = b
+            ' Mono's message box is a MessageBoxForm; Microsoft.VisualBasic's InputBox a plain Form.
+            Enqueue(Function(f) f.GetType().Name = "MessageBoxForm" OrElse f.GetType() Is GetType(Form),
+                    Sub(f)
+                        Shown.Add(AllText(f))
+                        Dim box = Controls(f).OfType(Of TextBox)().FirstOrDefault()
+                        If box Is Nothing Then
+                            Press(f, answer)
+                        Else
+                            box.Text = answer
+                            Press(f, If(answer = "", "Cancel", "OK"))
+                        End If
+                    End Sub)
         Next
+    End Sub
+
+    ''' <summary>Acts on the program's dialog T once it is open.</summary>
+    Public Sub [When](Of T As Form)(action As Action(Of T))
+        Enqueue(Function(f) TypeOf f Is T AndAlso f.Visible, Sub(f) action(CType(f, T)))
+    End Sub
+
+    Private Sub Enqueue(match As Func(Of Form, Boolean), act As Action(Of Form))
+        steps.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(match, act))
         answerTimer.Start()
     End Sub
 
     Private Sub answerTimer_Tick(sender As Object, e As EventArgs) Handles answerTimer.Tick
-        If answers.Count = 0 Then answerTimer.Stop() : Return
-        For Each f As Form In Application.OpenForms
-            ' Mono's message box is a MessageBoxForm; Microsoft.VisualBasic's InputBox a plain Form.
-            If f.GetType().Name <> "MessageBoxForm" AndAlso f.GetType() IsNot GetType(Form) Then Continue For
-            Dim answer = answers.Dequeue()
-            Shown.Add(AllText(f))
-            Dim box = Controls(f).OfType(Of TextBox)().FirstOrDefault()
-            If box IsNot Nothing Then
-                box.Text = answer
-                Press(f, If(answer = "", "Cancel", "OK"))
-            Else
-                Press(f, answer)
-            End If
-            Return
-        Next
+        If steps.Count = 0 Then answerTimer.Stop() : Return
+        Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(steps.Peek().Key)
+        If f Is Nothing Then Return
+        Dim act = steps.Dequeue().Value
+        ' Posted, not run here: Mono fires no timer tick while one is running, and the step may open
+        ' a dialog that a later step answers.
+        f.BeginInvoke(Sub()
+                          Try
+                              act(f)
+                          Catch ex As Exception
+                              If failure Is Nothing Then failure = ex
+                              f.Close()
+                          End Try
+                      End Sub)
     End Sub
 
     Private Sub Press(f As Form, caption As String)
@@ -114,5 +153,33 @@ Public Module UI
 
     Public Function Controls(parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controls(c)))
+    End Function
+End Module
+
+''' <summary>Starts the program's main window the way My.MyApplication does.</summary>
+Public Module Program
+    Public Function Start() As ObbeLia.MainForm
+        UI.Reset()
+        Dim main = UI.Form(Of ObbeLia.MainForm)()
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ''' <summary>Starts with the given JSS sensors saved in bluetooth_data, sensor n on channel n, and picks the first audio output.</summary>
+    Public Function StartPaired(ParamArray sensors As Integer()) As ObbeLia.MainForm
+        Dim lines As New List(Of String)
+        For Each n In sensors
+            lines.Add(Convert.ToInt64("001A7D00000" & n, 16).ToString())
+            lines.Add("JSS Sensor " & n)
+            lines.AddRange(Enumerable.Repeat("20", 9))
+            lines.Add("CH " & n)
+        Next
+        IO.File.WriteAllLines("bluetooth_data", lines)
+        UI.When(Of ObbeLia.OutputForm)(Sub(o)
+                                           o.ComboBoxOutPutDevice.SelectedIndex = 0
+                                           o.ButtonOK.PerformClick()
+                                       End Sub)
+        Return Start()
     End Function
 End Module
