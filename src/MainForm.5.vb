@@ -278,13 +278,14 @@ Partial Public Class MainForm
                         Exit Do
                     ElseIf 0 = String.Compare(Line, "", True) Then
                     Else
-                        ' Each record is three lines: address, name and channel text. Blank lines
-                        ' are skipped only where a record would start; the second and third lines
-                        ' are taken as they come.
+                        ' Each record is twelve lines, as written on pairing and on close: address,
+                        ' name, equalizer bands 0 to 8, then channel text. Blank lines are skipped
+                        ' only where a record would start; the other lines are taken as they come.
                         Item1 = ListViewSelected.Items.Add(Line)
-                        Line1 = readText.ReadLine()
-                        Item1.SubItems.Add(Line1)
-                        Item1.SubItems.Add(readText.ReadLine())
+                        For i = 1 To 11
+                            Line1 = readText.ReadLine()
+                            Item1.SubItems.Add(Line1)
+                        Next
 
                     End If
                 Loop
@@ -307,7 +308,7 @@ Partial Public Class MainForm
 
                         For i = 0 To (devicesCount - 1)
 
-                            USEDCHANNEL = ListViewSelected.Items.Item(i).SubItems(2).Text
+                            USEDCHANNEL = ListViewSelected.Items.Item(i).SubItems(11).Text
 
                             ' The channel text is compared ignoring case, so "ch 3" also selects
                             ' channel 3.
@@ -354,15 +355,24 @@ Partial Public Class MainForm
                                         LED_SetPair(USEDCHANNEL)
                                         myDevicesInfo(DeviceInUse).address = ListViewSelected.Items(i).SubItems(0).Text
                                         myDevicesInfo(DeviceInUse).name = ListViewSelected.Items(i).SubItems(1).Text
-                                        myDevicesInfo(DeviceInUse).channel = ListViewSelected.Items(i).SubItems(2).Text
+                                        myDevicesInfo(DeviceInUse).channel = ListViewSelected.Items(i).SubItems(11).Text
                                         myDevicesInfo(DeviceInUse).Status = deviceStatus.Connected ' Connected
+                                        myDevicesInfo(DeviceInUse).Equalizer_band0 = ListViewSelected.Items(i).SubItems(2).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band1 = ListViewSelected.Items(i).SubItems(3).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band2 = ListViewSelected.Items(i).SubItems(4).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band3 = ListViewSelected.Items(i).SubItems(5).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band4 = ListViewSelected.Items(i).SubItems(6).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band5 = ListViewSelected.Items(i).SubItems(7).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band6 = ListViewSelected.Items(i).SubItems(8).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band7 = ListViewSelected.Items(i).SubItems(9).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band8 = ListViewSelected.Items(i).SubItems(10).Text
 
                                         Exit Do
 
                                     Else
                                         Dim connectionError As String
                                         connectionError = textLanguage(configuration.lang, 10)
-                                        connectionError = connectionError & " " & DeviceInUse.ToString & textLanguage(configuration.lang, 10)
+                                        connectionError = connectionError & " " & DeviceInUse.ToString & textLanguage(configuration.lang, 11)
                                         Dim result2 As DialogResult = MessageBox.Show(connectionError, textLanguage(configuration.lang, 93), _
                                         MessageBoxButtons.YesNo)
                                         If (result2 = DialogResult.Yes) Then

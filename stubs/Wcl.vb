@@ -189,13 +189,13 @@ Namespace wcl
             Return wclErrors.WCL_E_SUCCESS
         End Function
 
-        ' Reports every sensor of the file through OnDiscoveryComplete before it returns.
+        ' Reports every sensor of the file in range through OnDiscoveryComplete before it returns.
         Public Function Discovery(ByVal radio As wclBluetoothRadio) As Integer
             Dim sensors As List(Of Sensor) = ReadSensors()
             If sensors Is Nothing Then Return wclErrors.WCL_E_NO_RADIO
             Dim found As New wclBluetoothDevices
             For Each s As Sensor In sensors
-                found.List.Add(New wclBluetoothDevice(s))
+                If s.InRange Then found.List.Add(New wclBluetoothDevice(s))
             Next
             RaiseEvent OnDiscoveryComplete(Me, New wclBluetoothDiscoveryCompleteEventArgs(radio, found))
             Return wclErrors.WCL_E_SUCCESS

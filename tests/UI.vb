@@ -35,6 +35,11 @@ Public Module UI
                                            Finally
                                                steps.Clear()
                                                Shown.Clear()
+                                               ' Closed as the user would, so the program lets go of its sensors.
+                                               For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot marshal).ToList()
+                                                   f.Close()
+                                                   f.Dispose()
+                                               Next
                                            End Try
                                        End Sub)
         ' A dialog nobody answers would hang every test after it.
@@ -64,9 +69,6 @@ Public Module UI
 
     ''' <summary>Drops the program's form instances, so the next test starts the program anew.</summary>
     Public Sub Reset()
-        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot marshal).ToList()
-            f.Dispose()
-        Next
         For Each p In MyForms().GetType().GetProperties().Where(Function(x) GetType(Form).IsAssignableFrom(x.PropertyType))
             p.SetValue(MyForms(), Nothing)
         Next
@@ -86,8 +88,8 @@ Public Module UI
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ' What to do with the dialogs that open next, in order: each step matches an open form and acts on it.
-    Private ReadOnly steps As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
+    ' What to do with the dialogs that open next: each step matches an open form and acts on it.
+    Private ReadOnly steps As New List(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private failure As Exception
     ' The text of each message or input box answered, in order.
     Public ReadOnly Shown As New List(Of String)
@@ -118,15 +120,21 @@ Public Module UI
     End Sub
 
     Private Sub Enqueue(match As Func(Of Form, Boolean), act As Action(Of Form))
-        steps.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(match, act))
+        steps.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(match, act))
         answerTimer.Start()
     End Sub
 
     Private Sub answerTimer_Tick(sender As Object, e As EventArgs) Handles answerTimer.Tick
         If steps.Count = 0 Then answerTimer.Stop() : Return
-        Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(steps.Peek().Key)
+        ' The first step, in order, whose dialog is open.
+        Dim f As Form = Nothing
+        Dim stepFound = steps.FirstOrDefault(Function(x)
+                                                 f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(x.Key)
+                                                 Return f IsNot Nothing
+                                             End Function)
         If f Is Nothing Then Return
-        Dim act = steps.Dequeue().Value
+        steps.Remove(stepFound)
+        Dim act = stepFound.Value
         ' Posted, not run here: Mono fires no timer tick while one is running, and the step may open
         ' a dialog that a later step answers.
         f.BeginInvoke(Sub()
@@ -168,6 +176,16 @@ Public Module Program
 
     ''' <summary>Starts with the given JSS sensors saved in bluetooth_data, sensor n on channel n, and picks the first audio output.</summary>
     Public Function StartPaired(ParamArray sensors As Integer()) As ObbeLia.MainForm
+        SavePaired(sensors)
+        UI.When(Of ObbeLia.OutputForm)(Sub(o)
+                                           o.ComboBoxOutPutDevice.SelectedIndex = 0
+                                           o.ButtonOK.PerformClick()
+                                       End Sub)
+        Return Start()
+    End Function
+
+    ''' <summary>Writes bluetooth_data as a pairing does, sensor n on channel n with flat bands.</summary>
+    Public Sub SavePaired(ParamArray sensors As Integer())
         Dim lines As New List(Of String)
         For Each n In sensors
             lines.Add(Convert.ToInt64("001A7D00000" & n, 16).ToString())
@@ -176,10 +194,20 @@ Public Module Program
             lines.Add("CH " & n)
         Next
         IO.File.WriteAllLines("bluetooth_data", lines)
-        UI.When(Of ObbeLia.OutputForm)(Sub(o)
-                                           o.ComboBoxOutPutDevice.SelectedIndex = 0
-                                           o.ButtonOK.PerformClick()
-                                       End Sub)
-        Return Start()
-    End Function
+    End Sub
+
+    ''' <summary>Switches JSS sensor n on or off (out of range) in the stand-in's sensors file.</summary>
+    Public Sub SetSensor(n As Integer, inRange As Boolean)
+        Dim lines = IO.File.ReadAllLines("sensors.txt").Select(Function(l) If(l.Contains("JSS Sensor " & n & ","), l.Replace(",off", "") & If(inRange, "", ",off"), l))
+        IO.File.WriteAllLines("sensors.txt", lines)
+    End Sub
+
+    ''' <summary>Lets the program run (its timer, its painting) for a while.</summary>
+    Public Sub Wait(milliseconds As Integer)
+        Dim clock = Stopwatch.StartNew()
+        While clock.ElapsedMilliseconds < milliseconds
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
 End Module
