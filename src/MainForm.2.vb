@@ -136,7 +136,7 @@ Partial Public Class MainForm
 
             player.SetWaveInDevice(0)
 
-            player.SetWaveOutDevice(SelectedOutputDevice)
+            player.SetWaveOutDevice(OutputCount - 1 - SelectedOutputDevice)
 
             player.OpenFile("wavein://volume=100;", TStreamFormat.sfAutodetect)
 

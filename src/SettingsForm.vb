@@ -93,7 +93,7 @@ Public Class SettingsForm
         ' This reads back the refresh text written by SlideRefresh_ValueChanged, a number followed
         ' by "ms". Assigning the slide fires ValueChanged again, which rewrites the timer interval
         ' and label with the same value.
-        SlideRefresh.Value = MainForm.LabelSampleRate.Text.ToString.Trim("ms")
+        SlideRefresh.Value = MainForm.LabelSampleRate.Text.ToString.Trim("ms".ToCharArray())
         SlideOffset.Value = MainForm.LeftVolume
     End Sub
     Private Sub ButtonInfo_Click(sender As Object, e As EventArgs) Handles ButtonInfo.Click
