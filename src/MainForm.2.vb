@@ -20,6 +20,7 @@ Partial Public Class MainForm
         Me.TextBoxDateTime.Visible = False
         Me.TextBoxVIN.Visible = False
         ButtonStop.Visible = False
+        ButtonPause.Visible = False
         ButtonRecord.Enabled = True
         PanelRadioButtons.Enabled = True
         ButtonBluetooth.Enabled = True

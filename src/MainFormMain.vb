@@ -456,6 +456,7 @@ Partial Public Class MainForm
             TextBoxVIN.Visible = True
 
             ButtonStop.Visible = True
+            ButtonPause.Visible = True
             MessagePause = textLanguage(configuration.lang, 74)
             ' While recording, every control that could change channel, settings or view is
             ' disabled.
