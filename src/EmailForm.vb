@@ -35,8 +35,7 @@ Public Class EmailForm
         Try
             Dim client As New SmtpClient
             Dim message As New MailMessage
-            client.UseDefaultCredentials = True
-            client.Host = "smtp.office365.com"
+            client.Host = My.Settings.MailHost
             ' With EnableSsl on port 587, SmtpClient starts TLS after connecting.
             client.Port = 587
             client.Credentials = New System.Net.NetworkCredential("products@mailsender.example", "YOUR_SMTP_PASSWORD")

@@ -42,6 +42,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("smtp.office365.com")>  _
+        Public ReadOnly Property MailHost() As String
+            Get
+                Return CType(Me("MailHost"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
