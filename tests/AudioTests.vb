@@ -121,10 +121,7 @@ Public Class AudioTests
                    main.ButtonSettings.PerformClick()
                    Assert.Equal("20", main.myDevicesInfo(1).Equalizer_band1)
                    main.Close()
-                   UI.When(Of OutputForm)(Sub(o)
-                                              o.ComboBoxOutPutDevice.SelectedIndex = 0
-                                              o.ButtonOK.PerformClick()
-                                          End Sub)
+                   Program.ChooseOutput(0)
                    main = Program.Start()
                    Assert.Equal(15000, main.player.GetEqualizerBandGain(0))
                End Sub)

@@ -30,10 +30,7 @@ Public Class BluetoothTests
                                                  Assert.Equal("CH 2", b.ListViewDevices.Items(0).SubItems(2).Text)
                                                  b.ButtonConnect.PerformClick()
                                              End Sub)
-                   UI.When(Of OutputForm)(Sub(o)
-                                              o.ComboBoxOutPutDevice.SelectedIndex = 1
-                                              o.ButtonOK.PerformClick()
-                                          End Sub)
+                   Program.ChooseOutput(1)
                    main.ButtonBluetooth.PerformClick()
                    Dim saved = File.ReadAllLines("bluetooth_data")
                    Assert.Equal(36, saved.Length)
@@ -72,10 +69,7 @@ Public Class BluetoothTests
                                                  UI.Answer("No")
                                                  b.ButtonConnect.PerformClick()
                                              End Sub)
-                   UI.When(Of OutputForm)(Sub(o)
-                                              o.ComboBoxOutPutDevice.SelectedIndex = 0
-                                              o.ButtonOK.PerformClick()
-                                          End Sub)
+                   Program.ChooseOutput(0)
                    main.ButtonBluetooth.PerformClick()
                    Assert.Equal("Connection Error|Connection failed on channel 1. Try again?", UI.Shown.Last())
                    Assert.Equal(24, File.ReadAllLines("bluetooth_data").Length)

@@ -48,10 +48,7 @@ Public Class SavedFilesTests
                                                 Assert.Contains("Access denied", refused.Message)
                                                 Assert.Equal({0, 0}, {clients(1).State, clients(2).State})
                                                 Assert.False(main.Timer_Master.Enabled)
-                                                UI.When(Of OutputForm)(Sub(o)
-                                                                           o.ComboBoxOutPutDevice.SelectedIndex = 0
-                                                                           o.ButtonOK.PerformClick()
-                                                                       End Sub)
+                                                Program.ChooseOutput(0)
                                                 f.ButtonExit.PerformClick()
                                             End Sub)
                    main.ButtonSavedFiles.PerformClick()

@@ -177,12 +177,17 @@ Public Module Program
     ''' <summary>Starts with the given JSS sensors saved in bluetooth_data, sensor n on channel n, and picks the first audio output.</summary>
     Public Function StartPaired(ParamArray sensors As Integer()) As ObbeLia.MainForm
         SavePaired(sensors)
-        UI.When(Of ObbeLia.OutputForm)(Sub(o)
-                                           o.ComboBoxOutPutDevice.SelectedIndex = 0
-                                           o.ButtonOK.PerformClick()
-                                       End Sub)
+        ChooseOutput(0)
         Return Start()
     End Function
+
+    ''' <summary>Chooses the audio output in the list SetUp shows next.</summary>
+    Public Sub ChooseOutput(position As Integer)
+        UI.When(Of ObbeLia.OutputForm)(Sub(o)
+                                           o.ComboBoxOutPutDevice.SelectedIndex = position
+                                           o.ButtonOK.PerformClick()
+                                       End Sub)
+    End Sub
 
     ''' <summary>Writes bluetooth_data as a pairing does, sensor n on channel n with flat bands.</summary>
     Public Sub SavePaired(ParamArray sensors As Integer())
