@@ -46,7 +46,6 @@ Public Class AudioTests
                    Assert.Equal(main.Labelanalog.Text, main.LabelDigital.Text)
                    Assert.InRange(CInt(main.LabelPeak.Text), CInt(main.LabelAvg.Text), 96)
                    Dim graphs As Control() = {main.WaveformGraph, main.WaveformGraphDigital, main.PictureBoxFFT, main.Controls.Find("Waterfall", True)(0), main.Controls.Find("Scope", True)(0)}
-                   main.PictureBoxFFT.Visible = True
                    Dim before = graphs.Select(AddressOf Picture).ToList()
                    main.RadioButtonCH1.PerformClick()
                    Program.Wait(900)

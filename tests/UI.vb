@@ -64,7 +64,7 @@ Public Module UI
 
     ''' <summary>The program's default instance of a form, as its own code reaches it (My.Forms).</summary>
     Public Function Form(Of T As Form)() As T
-        Return CType(FormsProperty(GetType(T).Name).GetValue(MyForms()), T)
+        Return CType(MyForms().GetType().GetProperty(GetType(T).Name).GetValue(MyForms()), T)
     End Function
 
     ''' <summary>Drops the program's form instances, so the next test starts the program anew.</summary>
@@ -77,10 +77,6 @@ Public Module UI
     Private Function MyForms() As Object
         Dim project = GetType(ObbeLia.MainForm).Assembly.GetType("ObbeLia.My.MyProject")
         Return project.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-    End Function
-
-    Private Function FormsProperty(name As String) As PropertyInfo
-        Return MyForms().GetType().GetProperty(name)
     End Function
 
     ''' <summary>Clicks a control the way a user does.</summary>
