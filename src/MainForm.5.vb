@@ -81,7 +81,7 @@ Partial Public Class MainForm
                     ' on, since HFP(DeviceInUse) is the only handle to it.
                     myDevicesInfo(DeviceInUse).Status = 2 ' Mute
                     DeviceInUse = 2
-                    ' Re_Connect_Device reassigns DeviceInUse while it walks the saved records, so
+                    ' Re_Connect_Device leaves DeviceInUse on this channel when it reconnects, and
                     ' the ConnectAudio and LED calls below use whatever value it leaves.
                     Re_Connect_Device(DeviceInUse)
                     HFP(DeviceInUse).ConnectAudio()
@@ -396,14 +396,15 @@ Partial Public Class MainForm
                             MessageBox.Show(textLanguage(configuration.lang, 13))
                         Else
                             ' After the scan, DeviceInUse holds the channel of the last record
-                            ' read. This loop replaces it with the highest-numbered channel whose
-                            ' Status is Connected. For example, with channels 2 and 5 connected it
-                            ' becomes 5. Channel 7 (MIC) is never chosen here.
+                            ' read. The requested channel gets the audio when it connected;
+                            ' otherwise this loop chooses the highest-numbered channel whose
+                            ' Status is Connected. Channel 7 (MIC) is never chosen here.
                             For i = 1 To 6
                                 If myDevicesInfo(i).Status = deviceStatus.Connected Then
                                     DeviceInUse = i
                                 End If
                             Next
+                            If myDevicesInfo(requestedDevice).Status = deviceStatus.Connected Then DeviceInUse = requestedDevice
 
 
                             If DeviceInUse <> 0 Then
