@@ -14,6 +14,7 @@ Public Class BluetoothForm
         LabelInfo.Text = MainForm.textLanguage(MainForm.configuration.lang, 7)
         ButtonDiscover.BackColor = SystemColors.HotTrack
         ButtonPushed = 1
+        ListViewDevices.Items.Clear()
         Dim Radios As New wcl.wclBluetoothRadios
         ' Continues only when wclShowError returns False. Only the first radio found is assigned
         ' to MainForm.Radio, which the connections below also use.
@@ -139,7 +140,7 @@ Public Class BluetoothForm
 
                 For X As Integer = 0 To num_devices - 1
                     Dim name As String = ListViewDevices.Items(X).SubItems(2).Text
-                    If (Not String.Compare(name, "Select Channel", True)) <> 0 Then
+                    If 0 = String.Compare(name, MainForm.textLanguage(MainForm.configuration.lang, 88), True) Then
                         MessageBox.Show(MainForm.textLanguage(MainForm.configuration.lang, 115))
                         sw_bluetooth_data.Close()
 
