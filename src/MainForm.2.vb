@@ -44,11 +44,11 @@ Partial Public Class MainForm
         ' The output path is wrapped in double quotes in the argument string, so a quote left in
         ' the VIN would end that path early.
         Dim VinText As String = WorkOrderForm.TextBoxVIN.Text.Replace("""", "")
-        ' With NewFile "X" and VIN "ABC" this gives: -i .\Recordings\X.avi -i .\Recordings\X.wav
+        ' With NewFile "X" and VIN "ABC" this gives: -y -i .\Recordings\X.avi -i .\Recordings\X.wav
         ' -c:v copy -c:a copy ".\Videos\Video-ABCX.avi". Both streams are copied without
         ' re-encoding. The input paths are not quoted, so NewFile must hold no spaces. These paths
         ' are relative to the working directory, while ffmpeg.exe comes from the startup folder.
-        proc.StartInfo.Arguments = "-i " + ".\Recordings\" + NewFile + ".avi " + "-i " + ".\Recordings\" + NewFile + ".wav" + " -c:v copy -c:a copy " + """.\Videos\" + "Video-" + VinText + NewFile + ".avi"""
+        proc.StartInfo.Arguments = "-y -i " + ".\Recordings\" + NewFile + ".avi " + "-i " + ".\Recordings\" + NewFile + ".wav" + " -c:v copy -c:a copy " + """.\Videos\" + "Video-" + VinText + NewFile + ".avi"""
         proc.StartInfo.UseShellExecute = False
         proc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         proc.StartInfo.RedirectStandardInput = True

@@ -476,14 +476,14 @@ Partial Public Class MainForm
 
             ' Audio comes from the default wave input at full volume.
             If (Not Recordplayer.OpenFile("wavein://src=mic;volume=100;", TStreamFormat.sfAutodetect)) Then
-                MessageBox.Show(player.GetError(), String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Recordplayer.GetError(), String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
             ' The .wav path is relative to the current directory, while ffmpeg.exe is located from
             ' the startup path.
             If Not Recordplayer.SetWaveOutFile(".\Recordings\" + NewFile + ".wav", TStreamFormat.sfWav, True) Then
 
-                MessageBox.Show(player.GetError(), String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Recordplayer.GetError(), String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             End If
 
@@ -496,7 +496,7 @@ Partial Public Class MainForm
             ' The gdigrab input captures the window whose title is exactly "Bluetooth ChassisEAR",
             ' so renaming the form's caption breaks the screen video. Quotes are stripped from the
             ' name so it cannot end the quoted output path early.
-            proc.StartInfo.Arguments = "-f gdigrab -framerate 30 -draw_mouse 0 -i title=""Bluetooth ChassisEAR"" -b: 3M "".\Recordings\" + NewFile.Replace("""", String.Empty) + ".avi"""
+            proc.StartInfo.Arguments = "-y -f gdigrab -framerate 30 -draw_mouse 0 -i title=""Bluetooth ChassisEAR"" -b: 3M "".\Recordings\" + NewFile.Replace("""", String.Empty) + ".avi"""
             proc.StartInfo.UseShellExecute = False                                          'Forcing this here isn't actually required, just sanity checking (it's the default)
             proc.StartInfo.WindowStyle = System.Diagnostics.ProcessWindowStyle.Hidden
             proc.StartInfo.RedirectStandardInput = True
