@@ -95,7 +95,11 @@ Public Class FileListForm
             ' and Dispose does not close the player.
             process.StartInfo.UseShellExecute = True
             process.StartInfo.RedirectStandardOutput = False
-            process.Start()
+            Try
+                process.Start()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
 
             process.Dispose()
             ListViewFile.SelectedItems.Clear() 'clear selected

@@ -104,13 +104,18 @@ Public Class SettingsForm
         Dim myProcess As System.Diagnostics.Process = New System.Diagnostics.Process()
 
         ' The relative name is opened through the shell with the program associated with the file
-        ' type. Process.Start throws if the file is not in the working directory.
+        ' type. When Process.Start throws, as it does for a file missing from the working
+        ' directory, its message is shown.
         myStringBuilder.Append("info.html")
         myProcess.StartInfo.FileName = myStringBuilder.ToString()
         myProcess.StartInfo.UseShellExecute = True
         myProcess.StartInfo.RedirectStandardOutput = False
 
-        myProcess.Start()
+        Try
+            myProcess.Start()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
         ' Dispose releases only this Process object. The viewer that was started keeps running.
         myProcess.Dispose()
     End Sub
@@ -126,7 +131,11 @@ Public Class SettingsForm
         myProcess.StartInfo.UseShellExecute = True
         myProcess.StartInfo.RedirectStandardOutput = False
 
-        myProcess.Start()
+        Try
+            myProcess.Start()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
         myProcess.Dispose()
     End Sub
 
