@@ -163,10 +163,10 @@ Public Class AudioTests
                    Dim main = Program.StartPaired(1)
                    UI.When(Of SettingsForm)(Sub(s)
                                                 ' Mono cannot hand a data file to its viewer; it refuses only a file that is there.
-                                                For Each button In {s.ButtonInfo, s.ButtonHelp}
-                                                    Dim refused = Assert.Throws(Of ComponentModel.Win32Exception)(Sub() button.PerformClick())
-                                                    Assert.Contains("Access denied", refused.Message)
-                                                Next
+                                                UI.Answer("OK", "OK")
+                                                s.ButtonInfo.PerformClick()
+                                                s.ButtonHelp.PerformClick()
+                                                Assert.Equal({"|Access denied", "|Access denied"}, UI.Shown)
                                                 s.Close()
                                             End Sub)
                    main.ButtonSettings.PerformClick()

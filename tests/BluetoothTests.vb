@@ -23,6 +23,7 @@ Public Class BluetoothTests
                    Dim main = Program.Start()
                    UI.When(Of BluetoothForm)(Sub(b)
                                                  b.ButtonDiscover.PerformClick()
+                                                 b.ButtonDiscover.PerformClick()
                                                  Assert.Equal({"JSS Sensor 1", "JSS Sensor 2", "JSS Sensor 3"}, Names(b))
                                                  ChooseChannel(b, 0, "CH 2")
                                                  ChooseChannel(b, 1, "CH 1")
@@ -42,6 +43,15 @@ Public Class BluetoothTests
                    Assert.Equal(3, main.HFP(1).State)
                    Assert.True(main.Timer_Master.Enabled)
                    Assert.True(main.ButtonRecord.Enabled)
+                   ' Sensor 2 (CH 1) drops and comes back: CH 1, reconnected, gets the audio
+                   ' although CH 2 is still connected.
+                   Program.SetSensor(2, False)
+                   Program.Wait(400)
+                   Program.SetSensor(2, True)
+                   UI.Answer("Yes")
+                   main.RadioButtonCH1.PerformClick()
+                   Assert.Equal(1, main.DeviceInUse)
+                   Assert.True(main.LedCh1.Value And main.RadioButtonCH1.Checked)
                End Sub)
     End Sub
 
@@ -75,6 +85,25 @@ Public Class BluetoothTests
                    Assert.Equal(24, File.ReadAllLines("bluetooth_data").Length)
                    Assert.Equal(0, main.HFP(1).State)
                    Assert.Equal(3, main.HFP(3).State)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Pair_in_French_refuses_a_row_without_a_channel()
+        UI.Run(Sub()
+                   File.WriteAllText("config", "1")
+                   Dim main = Program.Start()
+                   UI.When(Of BluetoothForm)(Sub(b)
+                                                 b.ButtonDiscover.PerformClick()
+                                                 ChooseChannel(b, 0, "CH 1")
+                                                 ChooseChannel(b, 1, "CH 2")
+                                                 UI.Answer("OK")
+                                                 b.ButtonConnect.PerformClick()
+                                                 b.Close()
+                                             End Sub)
+                   main.ButtonBluetooth.PerformClick()
+                   Assert.Equal("|" & main.textLanguage(1, 115), UI.Shown.Single())
+                   Assert.Empty(File.ReadAllLines("bluetooth_data"))
                End Sub)
     End Sub
 

@@ -29,6 +29,9 @@ Public Class RecordTests
                    Dim order = UI.Form(Of WorkOrderForm)()
                    order.TextBoxVIN.Text = "VIN123"
                    order.TextBoxWorkOrder.Text = "WO 77"
+                   ' Left by an earlier recording under the same name.
+                   File.WriteAllText("Recordings/WO77.avi", "old")
+                   File.WriteAllText("Videos/Video-VIN123WO77.avi", "old")
                    UI.Answer("WO 77")
                    main.ButtonRecord.PerformClick()
                    Assert.Contains("|WO 77|", UI.Shown.Single())

@@ -44,8 +44,9 @@ Public Class SavedFilesTests
                    UI.When(Of FileListForm)(Sub(f)
                                                 f.ListViewFile.Items(0).Selected = True
                                                 ' Mono cannot hand a file to the desktop's player; it refuses only a file that is there.
-                                                Dim refused = Assert.Throws(Of ComponentModel.Win32Exception)(Sub() f.ButtonPlay.PerformClick())
-                                                Assert.Contains("Access denied", refused.Message)
+                                                UI.Answer("OK")
+                                                f.ButtonPlay.PerformClick()
+                                                Assert.Equal("|Access denied", UI.Shown.Single())
                                                 Assert.Equal({0, 0}, {clients(1).State, clients(2).State})
                                                 Assert.False(main.Timer_Master.Enabled)
                                                 Program.ChooseOutput(0)
