@@ -18,7 +18,7 @@ Public Class EmailForm
         Me.LabelFrom.Text = MainForm.textLanguage(MainForm.configuration.lang, 133)
         Me.LabelTo.Text = MainForm.textLanguage(MainForm.configuration.lang, 134)
         Me.LabelSubject.Text = MainForm.textLanguage(MainForm.configuration.lang, 135)
-        Me.LabelAttchedFileName.Text = MainForm.textLanguage(MainForm.configuration.lang, 136)
+        Me.LabelAttachedFileName.Text = MainForm.textLanguage(MainForm.configuration.lang, 136)
         Me.ButtonSend.Text = MainForm.textLanguage(MainForm.configuration.lang, 137)
         Me.ButtonCancel.Text = MainForm.textLanguage(MainForm.configuration.lang, 130)
         Me.TextBoxSubject.Text = MainForm.textLanguage(MainForm.configuration.lang, 84) & ": " & WorkOrderForm.TextBoxWorkOrder.Text
@@ -38,13 +38,13 @@ Public Class EmailForm
             client.Host = My.Settings.MailHost
             ' With EnableSsl on port 587, SmtpClient starts TLS after connecting.
             client.Port = 587
-            client.Credentials = New System.Net.NetworkCredential("products@mailsender.example", "YOUR_SMTP_PASSWORD")
+            client.Credentials = New System.Net.NetworkCredential("products@mailsender.example", My.Settings.MailPassword)
             client.EnableSsl = True
             message = New MailMessage()
             message.From = New MailAddress(Me.TextBoxFrom.Text)
             ' An empty or malformed address throws here; the Catch below shows the message.
             message.To.Add(Me.TextBoxTo.Text)
-            message.Subject = MainForm.textLanguage(MainForm.configuration.lang, 138) & WorkOrderForm.TextBoxWorkOrder.Text
+            message.Subject = Me.TextBoxSubject.Text
             message.IsBodyHtml = False
             message.Body = Me.TextBoxBody.Text
             message.Attachments.Add(AttachmentFile)
@@ -60,5 +60,10 @@ Public Class EmailForm
 
     Private Sub ButtonCancel_Click(sender As Object, e As EventArgs) Handles ButtonCancel.Click
         Me.Close()
+    End Sub
+
+    ' Sent or not, the video is let go when the dialog closes.
+    Private Sub EmailForm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        AttachmentFile.Dispose()
     End Sub
 End Class

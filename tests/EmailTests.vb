@@ -41,12 +41,14 @@ Public Class EmailTests
                            Assert.Contains("not in the form required for an e-mail address", UI.Shown(0))
                            Assert.True(UI.Shown(1).EndsWith("|Email sent"), UI.Shown(1))
                            Dim message = File.ReadAllText(Directory.GetFiles(mail).Single())
-                           Assert.Contains("Subject: Work Order #WO77", message)
+                           Assert.Contains("Subject: Work Order: WO77", message)
                            Assert.Contains("To: office@dealer.example", message)
                            Assert.Contains("Dealer: Acme Motors", message)
                            Assert.Contains("VIN Number: VIN123", message)
                            Assert.Contains("Video-VIN123WO77.avi", message)
                            Assert.Contains(Convert.ToBase64String(video).Substring(0, 60), message.Replace(vbCrLf, ""))
+                           ' The dialogs let go of the video.
+                           File.Open("Videos/Video-VIN123WO77.avi", FileMode.Open, FileAccess.ReadWrite, FileShare.None).Dispose()
                        Finally
                            server.Kill()
                        End Try

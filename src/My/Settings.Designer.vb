@@ -51,6 +51,15 @@ Namespace My
                 Return CType(Me("MailHost"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public ReadOnly Property MailPassword() As String
+            Get
+                Return CType(Me("MailPassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
