@@ -121,9 +121,9 @@ Public Class BluetoothForm
         Dim fs_bluetooth_data As FileStream
         Dim sw_bluetooth_data As StreamWriter
 
-        ' FileMode.Create empties any existing file here, before the checks below, so an early
-        ' exit leaves it empty.
-        fs_bluetooth_data = New FileStream(".\bluetooth_data", FileMode.Create, FileAccess.Write)
+        ' The file is emptied only once the checks below have passed, so an early exit keeps the
+        ' earlier pairing.
+        fs_bluetooth_data = New FileStream(".\bluetooth_data", FileMode.OpenOrCreate, FileAccess.Write)
         sw_bluetooth_data = New StreamWriter(fs_bluetooth_data)
 
         Me.Cursor = Cursors.WaitCursor
@@ -166,6 +166,7 @@ Public Class BluetoothForm
                     Next
                 Next
                 ButtonConnect.BackColor = SystemColors.HotTrack
+                fs_bluetooth_data.SetLength(0)
 
                 LabelInfo.Text = MainForm.textLanguage(MainForm.configuration.lang, 116)
 
@@ -277,9 +278,15 @@ RetryConnect:
 
                 Next
 
-                ' DeviceInUse holds the slot of the last row whose text matched, whether or not
-                ' that row connected. It is still 0 only when no row matched, because Load resets
-                ' it.
+                ' DeviceInUse holds the slot of the last row whose text matched. When that row did
+                ' not connect, the highest connected channel 1 to 6 takes its place, or none. It is
+                ' 0 when no row matched, because Load resets it, or none connected.
+                If MainForm.myDevicesInfo(MainForm.DeviceInUse).Status <> MainForm.deviceStatus.Connected Then
+                    MainForm.DeviceInUse = 0
+                    For i As Integer = 1 To 6
+                        If MainForm.myDevicesInfo(i).Status = MainForm.deviceStatus.Connected Then MainForm.DeviceInUse = i
+                    Next
+                End If
                 If MainForm.DeviceInUse = 0 Then
                     MessageBox.Show(MainForm.textLanguage(MainForm.configuration.lang, 95))
                 Else
@@ -311,7 +318,7 @@ RetryConnect:
         End If
 
         ' Closing the writer flushes the records to disk. This runs on every path that gets here,
-        ' including the no radio and no devices cases.
+        ' including the no radio and no devices cases, which leave the file as it was.
         sw_bluetooth_data.Close()
         ButtonConnect.BackColor = SystemColors.Control
         ButtonConnect.Enabled = False

@@ -37,9 +37,10 @@ Partial Public Class MainForm
         ' input file is still being written.
         Recordplayer.StopPlayback()
         Recordplayer.Close()
-        ' The running process is killed and the same Process object is then set up again to run
-        ' ffmpeg.
+        ' The running process is killed, and once it has exited the same Process object is set up
+        ' again to run ffmpeg.
         proc.Kill()
+        proc.WaitForExit()
         proc.StartInfo.FileName = Application.StartupPath & "\ffmpeg.exe"
         ' The output path is wrapped in double quotes in the argument string, so a quote left in
         ' the VIN would end that path early.
@@ -135,7 +136,7 @@ Partial Public Class MainForm
             ' Blocks until OutputForm closes. SelectedOutputDevice is read only after that.
             OutputForm.ShowDialog(Me)
 
-            player.SetWaveInDevice(0)
+            player.SetWaveInDevice(InputDevice)
 
             player.SetWaveOutDevice(OutputCount - 1 - SelectedOutputDevice)
 
@@ -391,7 +392,7 @@ Partial Public Class MainForm
             If e.Devices.Count = 0 Then
                 MessageBox.Show(textLanguage(configuration.lang, 87))
             Else
-                Devices.Assign(Devices)
+                Devices.Assign(e.Devices)
                 For i = 0 To e.Devices.Count - 1
                     Name = ""
                     e.Devices.Item(i).GetName(e.Radio, Name)

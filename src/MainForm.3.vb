@@ -174,10 +174,17 @@ Partial Public Class MainForm
                         Next i
 
                         ' After the loop, DeviceInUse holds the slot of the last record processed.
-                        ' Only that channel gets its audio connected below.
+                        ' Only that channel gets its audio connected below; when it did not
+                        ' connect, the highest connected channel 1 to 6 takes its place, or none.
                         If DeviceInUse = 0 Then
                             MessageBox.Show(textLanguage(configuration.lang, 95)) ' No device to connect
                         Else
+                            If myDevicesInfo(DeviceInUse).Status <> deviceStatus.Connected Then
+                                DeviceInUse = 0
+                                For i_chan = 1 To 6
+                                    If myDevicesInfo(i_chan).Status = deviceStatus.Connected Then DeviceInUse = i_chan
+                                Next
+                            End If
                             ' Every connected channel 1 to 6, including the one about to carry
                             ' audio, is marked Mute. Slot 7 is not touched here.
                             For i_chan = 1 To 6

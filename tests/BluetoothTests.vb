@@ -76,15 +76,18 @@ Public Class BluetoothTests
                                                  Assert.Equal({"|No Bluetooth radio found", "|No compatible device found", "|Select a channel for each device", "|Each channel can be used only once"}, UI.Shown)
                                                  ChooseChannel(b, 2, "CH 2")
                                                  Program.SetSensor(1, False)
-                                                 UI.Answer("No")
+                                                 Program.SetSensor(3, False)
+                                                 UI.Answer("No", "No")
                                                  b.ButtonConnect.PerformClick()
                                              End Sub)
                    Program.ChooseOutput(0)
                    main.ButtonBluetooth.PerformClick()
-                   Assert.Equal("Connection Error|Connection failed on channel 1. Try again?", UI.Shown.Last())
-                   Assert.Equal(24, File.ReadAllLines("bluetooth_data").Length)
-                   Assert.Equal(0, main.HFP(1).State)
-                   Assert.Equal(3, main.HFP(3).State)
+                   Assert.Equal({"Connection Error|Connection failed on channel 1. Try again?", "Connection Error|Connection failed on channel 2. Try again?"}, UI.Shown.Skip(4))
+                   Assert.Equal(12, File.ReadAllLines("bluetooth_data").Length)
+                   Assert.Equal({0, 0, 3}, {main.HFP(1).State, main.HFP(2).State, main.HFP(3).State})
+                   ' The last row failed: the audio goes to the one that connected.
+                   Assert.Equal(3, main.DeviceInUse)
+                   Assert.True(main.LedCh3.Value And main.RadioButtonCH3.Checked)
                End Sub)
     End Sub
 
@@ -92,7 +95,7 @@ Public Class BluetoothTests
     Public Sub Pair_in_French_refuses_a_row_without_a_channel()
         UI.Run(Sub()
                    File.WriteAllText("config", "1")
-                   Dim main = Program.Start()
+                   Dim main = Program.StartPaired(3)
                    UI.When(Of BluetoothForm)(Sub(b)
                                                  b.ButtonDiscover.PerformClick()
                                                  ChooseChannel(b, 0, "CH 1")
@@ -103,7 +106,7 @@ Public Class BluetoothTests
                                              End Sub)
                    main.ButtonBluetooth.PerformClick()
                    Assert.Equal("|" & main.textLanguage(1, 115), UI.Shown.Single())
-                   Assert.Empty(File.ReadAllLines("bluetooth_data"))
+                   Assert.Equal(12, File.ReadAllLines("bluetooth_data").Length)
                End Sub)
     End Sub
 
@@ -119,6 +122,14 @@ Public Class BluetoothTests
                    Assert.True(main.LedCh3.Value)
                    Assert.Equal(3, main.DeviceInUse)
                    Assert.True(main.Timer_Master.Enabled)
+                   ' The last saved sensor is off as well: the audio goes to one that connected.
+                   main.Close()
+                   Program.SetSensor(3, False)
+                   UI.Answer("No", "No")
+                   main = Program.StartPaired(1, 2, 3)
+                   Assert.Equal(1, main.DeviceInUse)
+                   Assert.True(main.LedCh1.Value And main.RadioButtonCH1.Checked)
+                   Assert.Equal(3, UI.Shown.Count)
                End Sub)
     End Sub
 
@@ -129,6 +140,7 @@ Public Class BluetoothTests
                    Program.SavePaired(1)
                    UI.Answer("No", "OK")
                    Dim main = Program.Start()
+                   Assert.Equal("|No audio device connected", UI.Shown(1))
                    Assert.False(File.Exists("bluetooth_data"))
                    Assert.False(main.Timer_Master.Enabled)
                End Sub)
