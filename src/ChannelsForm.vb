@@ -297,7 +297,7 @@ Public Class ChannelsForm
             If indexSelected = 16 Then
                 ButtonDelete.Visible = False
                 Dim newLoc As String = InputBox(MainForm.textLanguage(MainForm.configuration.lang, 45), MainForm.textLanguage(MainForm.configuration.lang, 46))
-                If newLoc IsNot "" Then
+                If newLoc <> "" Then
 
                     ' The file is opened in Append mode and the new item goes to the end of the
                     ' list. This keeps the list order and the file order aligned, so the index
@@ -761,8 +761,14 @@ Public Class ChannelsForm
 
 
         ' Removing the item moves every later entry up by one, both in the list and in the
-        ' rewritten file.
+        ' rewritten file. It leaves no place selected, so the side buttons wait for a new pick.
         ListBoxLoc.Items.RemoveAt(ListBoxLoc.SelectedIndex)
+        ButtonF.Enabled = False
+        ButtonLF.Enabled = False
+        ButtonLR.Enabled = False
+        ButtonR.Enabled = False
+        ButtonRR.Enabled = False
+        ButtonRF.Enabled = False
 
         For Each loc In ListBoxLoc.Items
             swCreateLoc.WriteLine(loc)

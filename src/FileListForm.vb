@@ -117,10 +117,14 @@ Public Class FileListForm
 
         If ListViewFile.SelectedItems.Count > 0 Then
             Dim answer As String = InputBox("Enter new file name", "User Input")
-            If answer IsNot "" Then
+            If answer <> "" Then
                 ' RenameFile takes a bare name, not a path, and throws if a file with that name
-                ' already exists.
-                My.Computer.FileSystem.RenameFile(VideoDir + ListViewFile.SelectedItems(0).Text, answer)
+                ' already exists; its message is then shown.
+                Try
+                    My.Computer.FileSystem.RenameFile(VideoDir + ListViewFile.SelectedItems(0).Text, answer)
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                End Try
                 ListViewFile.Items.Clear()
                 file = DirectoryX.GetFiles()
 

@@ -113,21 +113,27 @@ Partial Public Class MainForm
             InitializeComponent()
 
             'get language first
-            Using MyReader As FileIO.TextFieldParser = New FileIO.TextFieldParser(configFile)
+            ' A missing or unreadable config file is reported, and the Bluetooth setup below still
+            ' runs.
+            Try
+                Using MyReader As FileIO.TextFieldParser = New FileIO.TextFieldParser(configFile)
 
-                Dim currentRowC As String()
-                MyReader.TextFieldType = FileIO.FieldType.Delimited
-                MyReader.SetDelimiters(",")
+                    Dim currentRowC As String()
+                    MyReader.TextFieldType = FileIO.FieldType.Delimited
+                    MyReader.SetDelimiters(",")
 
-                ' Every row overwrites the language, so the first field of the last row wins. An
-                ' empty file leaves configuration.lang unchanged.
-                While Not MyReader.EndOfData
-                    currentRowC = MyReader.ReadFields()
-                    configuration.lang = Integer.Parse(currentRowC(0))
-                End While
+                    ' Every row overwrites the language, so the first field of the last row wins. An
+                    ' empty file leaves configuration.lang unchanged.
+                    While Not MyReader.EndOfData
+                        currentRowC = MyReader.ReadFields()
+                        configuration.lang = Integer.Parse(currentRowC(0))
+                    End While
 
-                MyReader.Close()
-            End Using
+                    MyReader.Close()
+                End Using
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
 
             'setup windows bluetooth variable and library
             wclAPI = New wcl.wclAPI
@@ -404,6 +410,7 @@ Partial Public Class MainForm
 
             WaveformGraph.Visible = False
             WaveformGraphDigital.Visible = False
+            PictureBoxFFT.Visible = False
             Waterfall.Visible = True
             Scope.Visible = False
 
@@ -449,6 +456,22 @@ Partial Public Class MainForm
         NewFile = NewFile.Replace(" ", String.Empty)
         If NewFile <> "" Then
 
+            ' Audio comes from the default wave input at full volume. When the input or the .wav
+            ' file cannot be opened, the error is shown and nothing is recorded.
+            If (Not Recordplayer.OpenFile("wavein://src=mic;volume=100;", TStreamFormat.sfAutodetect)) Then
+                MessageBox.Show(Recordplayer.GetError(), String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+
+            ' The .wav path is relative to the current directory, while ffmpeg.exe is located from
+            ' the startup path.
+            If Not Recordplayer.SetWaveOutFile(".\Recordings\" + NewFile + ".wav", TStreamFormat.sfWav, True) Then
+
+                MessageBox.Show(Recordplayer.GetError(), String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Recordplayer.Close()
+                Exit Sub
+            End If
+
             TextBoxDateTime.Text = "Date Stamp: " + NewFile
             TextBoxDateTime.Visible = True
 
@@ -473,19 +496,6 @@ Partial Public Class MainForm
             ButtonLPView.Enabled = False
             ' The pause state starts fresh for each recording.
             pauseButtonStat = 0
-
-            ' Audio comes from the default wave input at full volume.
-            If (Not Recordplayer.OpenFile("wavein://src=mic;volume=100;", TStreamFormat.sfAutodetect)) Then
-                MessageBox.Show(Recordplayer.GetError(), String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
-
-            ' The .wav path is relative to the current directory, while ffmpeg.exe is located from
-            ' the startup path.
-            If Not Recordplayer.SetWaveOutFile(".\Recordings\" + NewFile + ".wav", TStreamFormat.sfWav, True) Then
-
-                MessageBox.Show(Recordplayer.GetError(), String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Error)
-
-            End If
 
             Recordplayer.StartPlayback()
 

@@ -59,8 +59,8 @@ Public Class SettingsForm
     End Sub
     ''' <summary>
     ''' Labels are localized before the values are loaded. Setting ComboBoxLanguage.SelectedIndex
-    ''' fires SelectedIndexChanged whenever the index changes, so the config file is rewritten on
-    ''' every load.
+    ''' fires SelectedIndexChanged whenever the index changes; that handler leaves the current
+    ''' language as it is.
     ''' </summary>
     Private Sub SettingsForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim tempLeft As Integer
@@ -140,6 +140,8 @@ Public Class SettingsForm
     End Sub
 
     Private Sub ComboBoxLanguage_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxLanguage.SelectedIndexChanged
+        ' Load shows the current language, which changes nothing, so the channel names stay.
+        If ComboBoxLanguage.SelectedIndex = MainForm.configuration.lang Then Exit Sub
 
         Try
             ' The language index is stored in memory before the file write. If the write throws,

@@ -63,8 +63,7 @@ Public Class AudioTests
                    Dim graphs As Control() = {main.WaveformGraph, main.WaveformGraphDigital, main.PictureBoxFFT, main.Controls.Find("Waterfall", True)(0), main.Controls.Find("Scope", True)(0)}
                    For picked = 0 To 4
                        main.ComboBoxGraph.SelectedIndex = picked
-                       ' The one in front is the one seen.
-                       Assert.Same(graphs(picked), main.PanelGraph.Controls.Cast(Of Control)().First(Function(c) c.Visible AndAlso graphs.Contains(c)))
+                       Assert.Equal(graphs.Select(Function(g, i) i = picked), graphs.Select(Function(g) g.Visible))
                    Next
                    main.ButtonView.PerformClick()
                    Assert.True(main.LabelDigital.Visible)

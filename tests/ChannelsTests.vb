@@ -16,6 +16,12 @@ Public Class ChannelsTests
                    main.ButtonChannel.PerformClick()
                    Assert.Equal("Engine - Left Front", main.LocationTextBoxCH2)
                    Assert.Equal("CH2: Engine - Left Front", main.LabelChannel.Text)
+                   ' Opening Settings, with no other language chosen, keeps the names.
+                   UI.When(Of SettingsForm)(Sub(s) s.Close())
+                   main.ButtonSettings.PerformClick()
+                   main.RadioButtonCH1.PerformClick()
+                   main.RadioButtonCH2.PerformClick()
+                   Assert.Equal("CH2: Engine - Left Front", main.LabelChannel.Text)
                End Sub)
     End Sub
 
@@ -41,6 +47,7 @@ Public Class ChannelsTests
         c.ListBoxLoc.SelectedIndex = 17
         Assert.True(c.ButtonDelete.Visible)
         c.ButtonDelete.PerformClick()
+        Assert.False(c.ButtonF.Enabled Or c.ButtonRR.Enabled)
         c.Close()
     End Sub
 

@@ -26,6 +26,18 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub Start_without_config_says_so_and_still_connects_the_sensors()
+        UI.Run(Sub()
+                   File.Delete("config")
+                   UI.Answer("OK")
+                   Dim main = Program.StartPaired(1)
+                   Assert.Contains("config", UI.Shown.Single())
+                   Assert.True(main.LedCh1.Value)
+                   Assert.Equal("Choose Channel", main.Label8.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LP_View_swaps_wide_and_compact_layouts()
         UI.Run(Sub()
                    Dim main = Program.Start()

@@ -56,13 +56,15 @@ Public Class RecordTests
     End Sub
 
     <Fact>
-    Public Sub Cancel_or_an_empty_name_records_nothing()
+    Public Sub Cancel_an_empty_name_or_one_that_cannot_be_written_records_nothing()
         UI.Run(Sub()
                    Dim main = Program.StartPaired(1)
-                   UI.Answer("", " ")
+                   UI.Answer("", " ", "WO/12", "OK")
                    main.ButtonRecord.PerformClick()
                    Assert.Matches("\|\d\d_\d\d_\d{4}_\d\d_\d\d_\d\d\|", UI.Shown(0))
                    main.ButtonRecord.PerformClick()
+                   main.ButtonRecord.PerformClick()
+                   Assert.Contains("Could not find a part of the path", UI.Shown.Last())
                    Assert.True(main.ButtonRecord.Enabled)
                    Assert.False(main.ButtonStop.Visible)
                    Assert.Empty(Directory.GetFiles("Recordings"))

@@ -20,6 +20,11 @@ Public Class SavedFilesTests
                                                 f.ButtonEmail.PerformClick()
                                                 Assert.Equal({"|No file was selected", "|No file was selected", "|Select a file first"}, UI.Shown.Select(Function(t) t.Substring(t.IndexOf("|"c))))
                                                 f.ListViewFile.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "Video-A1.avi").Selected = True
+                                                UI.Answer("Video-B2.avi", "OK")
+                                                f.ButtonFile.PerformClick()
+                                                Assert.Contains("already exists", UI.Shown.Last())
+                                                Assert.Equal({"Video-A1.avi", "Video-B2.avi"}, Names(f))
+                                                f.ListViewFile.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "Video-A1.avi").Selected = True
                                                 UI.Answer("Renamed.avi")
                                                 f.ButtonFile.PerformClick()
                                                 Assert.Equal({"Renamed.avi", "Video-B2.avi"}, Names(f))
