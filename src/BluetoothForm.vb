@@ -123,7 +123,7 @@ Public Class BluetoothForm
 
         ' The file is emptied only once the checks below have passed, so an early exit keeps the
         ' earlier pairing.
-        fs_bluetooth_data = New FileStream(".\bluetooth_data", FileMode.OpenOrCreate, FileAccess.Write)
+        fs_bluetooth_data = New FileStream(MainForm.bluetoothDataFile, FileMode.OpenOrCreate, FileAccess.Write)
         sw_bluetooth_data = New StreamWriter(fs_bluetooth_data)
 
         Me.Cursor = Cursors.WaitCursor
@@ -283,7 +283,7 @@ RetryConnect:
                 ' 0 when no row matched, because Load resets it, or none connected.
                 If MainForm.myDevicesInfo(MainForm.DeviceInUse).Status <> MainForm.deviceStatus.Connected Then
                     MainForm.DeviceInUse = 0
-                    For i As Integer = 1 To 6
+                    For i As Integer = 1 To MainForm.MaxClients
                         If MainForm.myDevicesInfo(i).Status = MainForm.deviceStatus.Connected Then MainForm.DeviceInUse = i
                     Next
                 End If

@@ -302,7 +302,7 @@ Public Class ChannelsForm
                     ' The file is opened in Append mode and the new item goes to the end of the
                     ' list. This keeps the list order and the file order aligned, so the index
                     ' rules above still hold after a restart.
-                    Dim foCreateLoc As New IO.FileStream(".\" & "data", IO.FileMode.Append, IO.FileAccess.Write)
+                    Dim foCreateLoc As New IO.FileStream(MainForm.listboxDataFile, IO.FileMode.Append, IO.FileAccess.Write)
                     Dim swCreateLoc As New IO.StreamWriter(foCreateLoc)
 
                     ListBoxLoc.Items.Add(newLoc)
@@ -672,7 +672,7 @@ Public Class ChannelsForm
     Private Sub ChannelsForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim loc As String
 
-        Dim FileReader As New IO.StreamReader(".\" & "data")
+        Dim FileReader As New IO.StreamReader(MainForm.listboxDataFile)
 
 
         Do
@@ -755,7 +755,7 @@ Public Class ChannelsForm
 
         ' Truncate empties the file at open. The file is opened before the item is removed, so a
         ' failure to open leaves the list as it was.
-        Dim foCreateLoc As New IO.FileStream(".\" & "data", IO.FileMode.Truncate, IO.FileAccess.Write)
+        Dim foCreateLoc As New IO.FileStream(MainForm.listboxDataFile, IO.FileMode.Truncate, IO.FileAccess.Write)
         Dim swCreateLoc As New IO.StreamWriter(foCreateLoc)
         Dim loc As String
 

@@ -83,7 +83,7 @@ Public Class FileListForm
 
         If ListViewFile.SelectedItems.Count > 0 Then  'play selected file
             ' Headset channels are indexed 1 to 6.
-            For channel = 1 To 6
+            For channel = 1 To MainForm.MaxClients
                 MainForm.HFP(channel).Disconnect()
             Next
 

@@ -181,13 +181,13 @@ Partial Public Class MainForm
                         Else
                             If myDevicesInfo(DeviceInUse).Status <> deviceStatus.Connected Then
                                 DeviceInUse = 0
-                                For i_chan = 1 To 6
+                                For i_chan = 1 To MaxClients
                                     If myDevicesInfo(i_chan).Status = deviceStatus.Connected Then DeviceInUse = i_chan
                                 Next
                             End If
                             ' Every connected channel 1 to 6, including the one about to carry
                             ' audio, is marked Mute. Slot 7 is not touched here.
-                            For i_chan = 1 To 6
+                            For i_chan = 1 To MaxClients
                                 If myDevicesInfo(i_chan).Status = deviceStatus.Connected Then myDevicesInfo(i_chan).Status = deviceStatus.Mute
                             Next
                             If DeviceInUse Then
@@ -219,7 +219,7 @@ Partial Public Class MainForm
                 Nb_CH_Connected = 0
                 It = 0
 
-                For i = 1 To 6
+                For i = 1 To MaxClients
 
                     If myDevicesInfo(i).Status <> deviceStatus.Off Then Nb_CH_Connected = 1
                 Next

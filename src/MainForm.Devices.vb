@@ -369,7 +369,7 @@ Partial Public Class MainForm
             CurDevice = CurDevice + 1
         End If
 
-        If (CurDevice >= Devices.Count) Or (CurClient > 6) Then
+        If (CurDevice >= Devices.Count) Or (CurClient > MaxClients) Then
             Exit Sub
         End If
     End Sub
@@ -440,7 +440,7 @@ Partial Public Class MainForm
 
         ' HFP and myDevicesInfo share channel numbers 1 to 6. The channel field must hold "CH n"
         ' for the LED lookup to match.
-        For i = 1 To 6
+        For i = 1 To MaxClients
             If Not myDevicesInfo(i).Status = deviceStatus.Off Then
                 HFP(i).Disconnect()
                 LED_SetUnPair(myDevicesInfo(i).channel)

@@ -218,8 +218,7 @@ Partial Class MainForm
         pointer = 0
         AveragReadingMAX = 0
         ' Reading and AvgReading are raised before the write and reset after it. So val is filled
-        ' at 1..5 and AvgVal at 1..AvgSampleCount, and index 0 is never written. val needs an
-        ' upper bound of at least 5, and AvgVal at least AvgSampleCount.
+        ' at 1..SampleCount and AvgVal at 1..AvgSampleCount, and index 0 is never written.
         Reading = Reading + 1
         AvgReading = AvgReading + 1
         player.GetVUData(l, r)
@@ -228,16 +227,16 @@ Partial Class MainForm
         ' becomes 60.
         val(Reading) = CInt(((l - LeftVolume) + (r - RightVolume)) / 2)
         AvgVal(AvgReading) = CInt(((l - LeftVolume) + (r - RightVolume)) / 2)
-        If Reading = 5 Then
+        If Reading = SampleCount Then
             Reading = 0
         End If
         If AvgReading = AvgSampleCount Then
             AvgReading = 0
         End If
-        For pointer = 1 To 5
+        For pointer = 1 To SampleCount
             AveragReadingSUM = val(pointer) + AveragReadingSUM
         Next
-        AvgReadingData = CInt(AveragReadingSUM / 5)
+        AvgReadingData = CInt(AveragReadingSUM / SampleCount)
         ' Clamping to 1..120 keeps zero and negative input away from Math.Log, which returns
         ' -Infinity or NaN there, and CInt would then throw. The ceiling caps Average at CInt(20 *
         ' ln 120) = 96.
@@ -257,9 +256,7 @@ Partial Class MainForm
             End If
         Next
 
-        ' The loop sums AvgSampleCount entries but divides by the literal 15, so the two must
-        ' change together.
-        AvgPreviousData = CInt(AveragReadingSUM / 15)
+        AvgPreviousData = CInt(AveragReadingSUM / AvgSampleCount)
         If (AvgPreviousData <= 0) Then
             AvgPreviousData = 1
         End If

@@ -399,7 +399,7 @@ Partial Public Class MainForm
                             ' read. The requested channel gets the audio when it connected;
                             ' otherwise this loop chooses the highest-numbered channel whose
                             ' Status is Connected. Channel 7 (MIC) is never chosen here.
-                            For i = 1 To 6
+                            For i = 1 To MaxClients
                                 If myDevicesInfo(i).Status = deviceStatus.Connected Then
                                     DeviceInUse = i
                                 End If
@@ -454,7 +454,7 @@ Partial Public Class MainForm
         Dim StateClient As Integer
         Dim USEDCHANNEL As String
 
-        For i = 1 To 6
+        For i = 1 To MaxClients
             USEDCHANNEL = ""
             ' Check the connection state
             StateClient = HFP(i).State ' 0 - stDisconnected, 1 - stResolving, 2 - stConnecting, 3 - stConnected, 4 - stDisconnecting

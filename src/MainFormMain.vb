@@ -55,7 +55,7 @@ Partial Public Class MainForm
         ' Each device not Off is saved as exactly 12 lines: address, name, equalizer bands 0 to 8,
         ' then channel. Whatever reads this file must use the same count and order, or every later
         ' device shifts.
-        For i = 0 To 6 Step 1
+        For i = 0 To MaxClients Step 1
             If myDevicesInfo(i).Status <> deviceStatus.Off Then
                 Writer.WriteLine(myDevicesInfo(i).address)
                 Writer.WriteLine(myDevicesInfo(i).name)
@@ -77,7 +77,7 @@ Partial Public Class MainForm
         player.Close()
         ' Connections are closed before wclAPI.Unload below, while the library is still loaded.
         ' Only devices that are not Off are disconnected.
-        For i = 1 To 6 Step 1
+        For i = 1 To MaxClients Step 1
             If myDevicesInfo(i).Status <> deviceStatus.Off Then
                 HFP(i).Disconnect()
             End If
@@ -86,12 +86,12 @@ Partial Public Class MainForm
 
         wclAPI.Unload()
 
-        For i = 1 To 6 Step 1
+        For i = 1 To MaxClients Step 1
             HFP(i) = Nothing
 
         Next
 
-        For i = 1 To 5 Step 1
+        For i = 1 To SampleCount Step 1
             val(i) = 0
 
         Next
@@ -142,15 +142,15 @@ Partial Public Class MainForm
             Devices = New wcl.wclBluetoothDevices
             ' An upper bound of 6 gives seven slots, 0 to 6. Only slots 1 to 6 get a client and
             ' handlers below, so slot 0 stays Nothing.
-            HFP = New wcl.wclBluetoothHandsFreeClient(6) {}
+            HFP = New wcl.wclBluetoothHandsFreeClient(MaxClients) {}
 
-            For i = 1 To 6 Step 1 'initialized HFP device array
+            For i = 1 To MaxClients Step 1 'initialized HFP device array
                 HFP(i) = New wcl.wclBluetoothHandsFreeClient()
                 AddHandler HFP(i).OnConnect, AddressOf Me.HFP_OnConnect
                 AddHandler HFP(i).OnDisconnect, AddressOf Me.HFP_OnDisconnect
 
             Next
-            For i = 1 To 6 Step 1 'Initialize loading deviceinfo
+            For i = 1 To MaxClients Step 1 'Initialize loading deviceinfo
                 myDevicesInfo(i).address = ""
                 myDevicesInfo(i).name = ""
                 myDevicesInfo(i).channel = ""

@@ -150,8 +150,8 @@ Public Class SettingsForm
 
             ' The config file holds only the language index on one line. Its relative path
             ' resolves against the current working directory.
-            File.Delete(".\config")
-            Dim fs1 As New FileStream(".\config", FileMode.Create, FileAccess.Write)
+            File.Delete(MainForm.configFile)
+            Dim fs1 As New FileStream(MainForm.configFile, FileMode.Create, FileAccess.Write)
             Dim writer As New StreamWriter(fs1)
 
             writer.WriteLine(MainForm.configuration.lang)
@@ -201,7 +201,7 @@ Public Class SettingsForm
 
         ' This covers indices 0 to 6, seven entries, while the LED branches below read only 1 to
         ' 6. Entries whose Status is Off keep their equalizer values.
-        For j As Integer = 0 To 6
+        For j As Integer = 0 To MainForm.MaxClients
             If MainForm.myDevicesInfo(j).Status <> MainForm.deviceStatus.Off Then
                 MainForm.myDevicesInfo(j).Equalizer_band0 = 20
                 MainForm.myDevicesInfo(j).Equalizer_band1 = 20
