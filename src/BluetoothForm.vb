@@ -139,8 +139,8 @@ Public Class BluetoothForm
             Else
 
                 For X As Integer = 0 To num_devices - 1
-                    Dim name As String = ListViewDevices.Items(X).SubItems(2).Text
-                    If 0 = String.Compare(name, MainForm.textLanguage(MainForm.configuration.lang, 88), True) Then
+                    Dim channel As String = ListViewDevices.Items(X).SubItems(2).Text
+                    If 0 = String.Compare(channel, MainForm.textLanguage(MainForm.configuration.lang, 88), True) Then
                         MessageBox.Show(MainForm.textLanguage(MainForm.configuration.lang, 115))
                         sw_bluetooth_data.Close()
 
@@ -151,12 +151,12 @@ Public Class BluetoothForm
 
                 'informa que tenga un único elemento en la columna CH
                 For X As Integer = 0 To num_devices - 1
-                    Dim name_x As String = ListViewDevices.Items(X).SubItems(2).Text
+                    Dim channel_x As String = ListViewDevices.Items(X).SubItems(2).Text
                     For Y As Integer = X + 1 To num_devices - 1
-                        Dim name_y As String = ListViewDevices.Items(Y).SubItems(2).Text
+                        Dim channel_y As String = ListViewDevices.Items(Y).SubItems(2).Text
                         ' Channels must be unique, compared ignoring case. Any pair of rows
                         ' sharing one stops the method before any connection is tried.
-                        If (0 = String.Compare(name_x, name_y, True)) Then
+                        If (0 = String.Compare(channel_x, channel_y, True)) Then
                             MessageBox.Show(MainForm.textLanguage(MainForm.configuration.lang, 9))
                             sw_bluetooth_data.Close()
 
@@ -173,30 +173,30 @@ Public Class BluetoothForm
                 For X As Integer = 0 To num_devices - 1
 ' Jumping back here repeats the same row X, so a retry re-reads its channel and connects again.
 RetryConnect:
-                    Dim TmpStr As String = ListViewDevices.Items(X).SubItems(2).Text 'Me llevo el nombre del dispositivo
+                    Dim channel As String = ListViewDevices.Items(X).SubItems(2).Text 'Me llevo el nombre del dispositivo
 
                     ' Channel text maps to HFP and myDevicesInfo slots 1 to 7, compared ignoring
                     ' case, and "MIC" takes slot 7. A row that matches none keeps the previous
                     ' row's slot.
-                    If (0 = String.Compare(TmpStr, "CH 1", True)) Then
+                    If (0 = String.Compare(channel, "CH 1", True)) Then
                         MainForm.DeviceInUse = 1
                     End If
-                    If (0 = String.Compare(TmpStr, "CH 2", True)) Then
+                    If (0 = String.Compare(channel, "CH 2", True)) Then
                         MainForm.DeviceInUse = 2
                     End If
-                    If (0 = String.Compare(TmpStr, "CH 3", True)) Then
+                    If (0 = String.Compare(channel, "CH 3", True)) Then
                         MainForm.DeviceInUse = 3
                     End If
-                    If (0 = String.Compare(TmpStr, "CH 4", True)) Then
+                    If (0 = String.Compare(channel, "CH 4", True)) Then
                         MainForm.DeviceInUse = 4
                     End If
-                    If (0 = String.Compare(TmpStr, "CH 5", True)) Then
+                    If (0 = String.Compare(channel, "CH 5", True)) Then
                         MainForm.DeviceInUse = 5
                     End If
-                    If (0 = String.Compare(TmpStr, "CH 6", True)) Then
+                    If (0 = String.Compare(channel, "CH 6", True)) Then
                         MainForm.DeviceInUse = 6
                     End If
-                    If (0 = String.Compare(TmpStr, "MIC", True)) Then
+                    If (0 = String.Compare(channel, "MIC", True)) Then
                         MainForm.DeviceInUse = 7
                     End If
 
@@ -209,7 +209,7 @@ RetryConnect:
                     Res = MainForm.HFP(MainForm.DeviceInUse).Connect()
 
                     If (Res = 0) Then 'Si el dispositivo se conecta correctamente
-                        MainForm.LED_SetPair(TmpStr)
+                        MainForm.LED_SetPair(channel)
 
                         MainForm.myDevicesInfo(MainForm.DeviceInUse).address = ListViewDevices.Items(X).SubItems(0).Text
                         MainForm.myDevicesInfo(MainForm.DeviceInUse).name = ListViewDevices.Items(X).SubItems(1).Text
@@ -246,13 +246,13 @@ RetryConnect:
 
                     Else 'Si el dispositivo no se conecta correctamente
 
-                        Dim fullstring1 As String
-                        fullstring1 = MainForm.textLanguage(MainForm.configuration.lang, 92)
+                        Dim connectionError As String
+                        connectionError = MainForm.textLanguage(MainForm.configuration.lang, 92)
 
                         Me.Cursor = Cursors.Default
                         ' The slot number is placed after the localised message.
-                        fullstring1 = fullstring1 & " " & MainForm.DeviceInUse.ToString & MainForm.textLanguage(MainForm.configuration.lang, 11)
-                        Dim Result1 As DialogResult = MessageBox.Show(fullstring1, MainForm.textLanguage(MainForm.configuration.lang, 93), MessageBoxButtons.YesNo)
+                        connectionError = connectionError & " " & MainForm.DeviceInUse.ToString & MainForm.textLanguage(MainForm.configuration.lang, 11)
+                        Dim Result1 As DialogResult = MessageBox.Show(connectionError, MainForm.textLanguage(MainForm.configuration.lang, 93), MessageBoxButtons.YesNo)
                         If Result1 = DialogResult.Yes Then
                             Me.Cursor = Cursors.WaitCursor
 

@@ -14,14 +14,14 @@ Public Class FileListForm
     Private Sub FileListForm_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' GetFiles throws if the Videos folder does not exist.
         Dim DirectoryX As New DirectoryInfo(VideoDir)
-        Dim file() As FileInfo
-        file = DirectoryX.GetFiles()
+        Dim files() As FileInfo
+        files = DirectoryX.GetFiles()
 
         playButton = False
 
         ListViewFile.Items.Clear()
-        For Each files As FileInfo In file
-            ListViewFile.Items.Add(files.Name)
+        For Each file As FileInfo In files
+            ListViewFile.Items.Add(file.Name)
         Next
 
         'Assign language to buttons and ListViewFile
@@ -56,8 +56,8 @@ Public Class FileListForm
                 ' The list is rebuilt from disk so it matches the folder after the delete.
                 fileList = DirectoryX.GetFiles()
 
-                For Each files As FileInfo In fileList  'update listfileview with new list of files
-                    ListViewFile.Items.Add(files.Name)
+                For Each file As FileInfo In fileList  'update listfileview with new list of files
+                    ListViewFile.Items.Add(file.Name)
                 Next
             End If
             ListViewFile.SelectedItems.Clear() 'clear selected
@@ -111,9 +111,9 @@ Public Class FileListForm
 
     Private Sub ButtonFile_Click(sender As Object, e As EventArgs) Handles ButtonFile.Click
         Dim DirectoryX As New DirectoryInfo(VideoDir)
-        Dim file() As FileInfo
+        Dim files() As FileInfo
 
-        file = DirectoryX.GetFiles()
+        files = DirectoryX.GetFiles()
 
         If ListViewFile.SelectedItems.Count > 0 Then
             Dim answer As String = InputBox("Enter new file name", "User Input")
@@ -126,10 +126,10 @@ Public Class FileListForm
                     MessageBox.Show(ex.Message)
                 End Try
                 ListViewFile.Items.Clear()
-                file = DirectoryX.GetFiles()
+                files = DirectoryX.GetFiles()
 
-                For Each files As FileInfo In file
-                    ListViewFile.Items.Add(files.Name)
+                For Each file As FileInfo In files
+                    ListViewFile.Items.Add(file.Name)
                 Next
             End If
         Else

@@ -31,15 +31,15 @@ Partial Public Class MainForm
     Sub Connect_Devices()
         ' Used only as an in-memory table of the saved records. It is never added to the form.
         ' Subitem 0 is the address.
-        Dim DiscoveredDevices As New System.Windows.Forms.ListView
+        Dim SavedDevices As New System.Windows.Forms.ListView
         Dim Ln As Integer 'number of items in list
-        Dim i As Integer, j As Integer, iknown As Integer
+        Dim i As Integer, connectResult As Integer
 
         Dim Found As wcl.wclBluetoothRadios
 
         Dim MyReader As StreamReader
         Dim Addr As String, Name As String, band0 As String, band1 As String, band2 As String, band3 As String
-        Dim band4 As String, band5 As String, band6 As String, band7 As String, stCH As String
+        Dim band4 As String, band5 As String, band6 As String, band7 As String, band8 As String
         Dim ListViewColumn As ListViewItem
         Dim channel As String, It As Integer, Msg As String
         Dim res As DialogResult
@@ -53,44 +53,44 @@ Partial Public Class MainForm
                 Found = New wcl.wclBluetoothRadios
 
 
-                ' Each record is a run of 12 lines: address, a line stored in subitem 1, name,
-                ' eight band lines, then the channel label. Blank lines between records are
+                ' Each record is a run of 12 lines: address, name, nine band lines, then the
+                ' channel label. Blank lines between records are
                 ' skipped. The loop ends when ReadLine returns Nothing.
                 Do  'Ajoute dans liste les devices trouves dans le data file precedemment sauve
                     Addr = MyReader.ReadLine
                     If Addr Is Nothing Then Exit Do
                     If 0 <> String.Compare(Addr, "", True) Then
-                        ListViewColumn = DiscoveredDevices.Items.Add(Addr)
-                        stCH = MyReader.ReadLine
-                        ListViewColumn.SubItems.Add(stCH)
-
+                        ListViewColumn = SavedDevices.Items.Add(Addr)
                         Name = MyReader.ReadLine
                         ListViewColumn.SubItems.Add(Name)
+
                         band0 = MyReader.ReadLine
                         ListViewColumn.SubItems.Add(band0)
-
                         band1 = MyReader.ReadLine
                         ListViewColumn.SubItems.Add(band1)
+
                         band2 = MyReader.ReadLine
                         ListViewColumn.SubItems.Add(band2)
-
                         band3 = MyReader.ReadLine
                         ListViewColumn.SubItems.Add(band3)
+
                         band4 = MyReader.ReadLine
                         ListViewColumn.SubItems.Add(band4)
-
                         band5 = MyReader.ReadLine
                         ListViewColumn.SubItems.Add(band5)
+
                         band6 = MyReader.ReadLine
                         ListViewColumn.SubItems.Add(band6)
-
                         band7 = MyReader.ReadLine
                         ListViewColumn.SubItems.Add(band7)
+
+                        band8 = MyReader.ReadLine
+                        ListViewColumn.SubItems.Add(band8)
                         ListViewColumn.SubItems.Add(MyReader.ReadLine) ' channel 
                     End If
                 Loop
                 MyReader.Close()
-                Ln = DiscoveredDevices.Items.Count()
+                Ln = SavedDevices.Items.Count()
 
 
                 ' Proceeds only when EnumRadios reports no error. Then it checks that a radio
@@ -114,7 +114,7 @@ Partial Public Class MainForm
 
                             ' Subitem 11 is the twelfth line of a record, which holds the channel
                             ' label.
-                            channel = DiscoveredDevices.Items(i).SubItems(11).Text
+                            channel = SavedDevices.Items(i).SubItems(11).Text
 
                             ' The comparison ignores case. Each label maps to a fixed slot, so two
                             ' records with the same label land in the same HFP and myDevicesInfo
@@ -128,11 +128,11 @@ Partial Public Class MainForm
                             If 0 = String.Compare(channel, "MIC", True) Then DeviceInUse = 7
 
                             HFP(DeviceInUse).Radio = Radio
-2:                          HFP(DeviceInUse).Address = DiscoveredDevices.Items.Item(i).SubItems.Item(0).Text
+2:                          HFP(DeviceInUse).Address = SavedDevices.Items.Item(i).SubItems.Item(0).Text
                             ' Every channel, MIC included, connects to the hands-free service.
                             HFP(DeviceInUse).Service = wcl.wclUUIDs.HandsfreeServiceClass_UUID
-                            iknown = HFP(DeviceInUse).Connect()
-                            If iknown <> 0 Then
+                            connectResult = HFP(DeviceInUse).Connect()
+                            If connectResult <> 0 Then
                                 Msg = textLanguage(configuration.lang, 92)
                                 Msg = Msg + " " + DeviceInUse.ToString + textLanguage(configuration.lang, 11)
                                 res = MessageBox.Show(Msg, textLanguage(configuration.lang, 93), MessageBoxButtons.YesNo)
@@ -152,19 +152,19 @@ Partial Public Class MainForm
                                 LED_SetPair(channel)
                                 ' Device info is stored only after a successful Connect. A failed
                                 ' channel keeps its earlier status.
-                                myDevicesInfo(DeviceInUse).address = DiscoveredDevices.Items.Item(i).SubItems.Item(0).Text
-                                myDevicesInfo(DeviceInUse).name = DiscoveredDevices.Items.Item(i).SubItems.Item(1).Text
-                                myDevicesInfo(DeviceInUse).channel = DiscoveredDevices.Items.Item(i).SubItems.Item(11).Text
+                                myDevicesInfo(DeviceInUse).address = SavedDevices.Items.Item(i).SubItems.Item(0).Text
+                                myDevicesInfo(DeviceInUse).name = SavedDevices.Items.Item(i).SubItems.Item(1).Text
+                                myDevicesInfo(DeviceInUse).channel = SavedDevices.Items.Item(i).SubItems.Item(11).Text
                                 myDevicesInfo(DeviceInUse).Status = deviceStatus.Connected
-                                myDevicesInfo(DeviceInUse).Equalizer_band0 = DiscoveredDevices.Items.Item(i).SubItems.Item(2).Text
-                                myDevicesInfo(DeviceInUse).Equalizer_band1 = DiscoveredDevices.Items.Item(i).SubItems.Item(3).Text
-                                myDevicesInfo(DeviceInUse).Equalizer_band2 = DiscoveredDevices.Items.Item(i).SubItems.Item(4).Text
-                                myDevicesInfo(DeviceInUse).Equalizer_band3 = DiscoveredDevices.Items.Item(i).SubItems.Item(5).Text
-                                myDevicesInfo(DeviceInUse).Equalizer_band4 = DiscoveredDevices.Items.Item(i).SubItems.Item(6).Text
-                                myDevicesInfo(DeviceInUse).Equalizer_band5 = DiscoveredDevices.Items.Item(i).SubItems.Item(7).Text
-                                myDevicesInfo(DeviceInUse).Equalizer_band6 = DiscoveredDevices.Items.Item(i).SubItems.Item(8).Text
-                                myDevicesInfo(DeviceInUse).Equalizer_band7 = DiscoveredDevices.Items.Item(i).SubItems.Item(9).Text
-                                myDevicesInfo(DeviceInUse).Equalizer_band8 = DiscoveredDevices.Items.Item(i).SubItems.Item(10).Text
+                                myDevicesInfo(DeviceInUse).Equalizer_band0 = SavedDevices.Items.Item(i).SubItems.Item(2).Text
+                                myDevicesInfo(DeviceInUse).Equalizer_band1 = SavedDevices.Items.Item(i).SubItems.Item(3).Text
+                                myDevicesInfo(DeviceInUse).Equalizer_band2 = SavedDevices.Items.Item(i).SubItems.Item(4).Text
+                                myDevicesInfo(DeviceInUse).Equalizer_band3 = SavedDevices.Items.Item(i).SubItems.Item(5).Text
+                                myDevicesInfo(DeviceInUse).Equalizer_band4 = SavedDevices.Items.Item(i).SubItems.Item(6).Text
+                                myDevicesInfo(DeviceInUse).Equalizer_band5 = SavedDevices.Items.Item(i).SubItems.Item(7).Text
+                                myDevicesInfo(DeviceInUse).Equalizer_band6 = SavedDevices.Items.Item(i).SubItems.Item(8).Text
+                                myDevicesInfo(DeviceInUse).Equalizer_band7 = SavedDevices.Items.Item(i).SubItems.Item(9).Text
+                                myDevicesInfo(DeviceInUse).Equalizer_band8 = SavedDevices.Items.Item(i).SubItems.Item(10).Text
 
                             End If
 

@@ -379,7 +379,7 @@ Partial Public Class MainForm
         Check_OnDisconnect()
     End Sub
 
-    Private Sub Discovery_OnDiscoveryComplete1(ByVal sender As Object, ByVal e As wcl.wclBluetoothDiscoveryCompleteEventArgs) Handles Discovery.OnDiscoveryComplete
+    Private Sub Discovery_OnDiscoveryComplete(ByVal sender As Object, ByVal e As wcl.wclBluetoothDiscoveryCompleteEventArgs) Handles Discovery.OnDiscoveryComplete
         Dim i As Integer
         Dim Item As ListViewItem
         Dim Name As String

@@ -204,7 +204,7 @@ Partial Class MainForm
     Private Sub Timer_Master_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Master.Tick
         Dim AvgReadingData As Integer
         Dim AvgPreviousData As Integer
-        Dim averageArrayMAX As Integer
+        Dim averageDb As Integer
         Dim AveragReadingMAX As Integer
         Dim AveragReadingSUM As Integer = 0
         Dim l As Integer = 0
@@ -212,7 +212,7 @@ Partial Class MainForm
         Dim Prevavg As Integer
         Dim pointer As Integer
         Dim Average As Integer
-        Dim audioVal As Integer
+        Dim peakDb As Integer
         Dim randomValue As New System.Random()
         Dim i As Integer
         pointer = 0
@@ -264,12 +264,12 @@ Partial Class MainForm
         If (AveragReadingMAX <= 0) Then
             AveragReadingMAX = 1
         End If
-        averageArrayMAX = CInt(20 * Math.Log(AvgPreviousData))
-        AvgvalTotalMAX = averageArrayMAX
-        audioVal = CInt(20 * Math.Log(AveragReadingMAX))
+        averageDb = CInt(20 * Math.Log(AvgPreviousData))
+        AvgvalTotalMAX = averageDb
+        peakDb = CInt(20 * Math.Log(AveragReadingMAX))
 
-        LabelAvg.Text = CStr(averageArrayMAX)
-        LabelPeak.Text = CStr(audioVal)
+        LabelAvg.Text = CStr(averageDb)
+        LabelPeak.Text = CStr(peakDb)
         ' Math.Log is the natural logarithm. Readings of 10, 20, 30, 40 and 50 average to 30 and
         ' give CInt(20 * 3.401) = 68.
         Average = CInt(20 * Math.Log(AvgReadingData))

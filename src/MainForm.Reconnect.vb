@@ -252,12 +252,12 @@ Partial Public Class MainForm
     ''' BluetoothForm instead. Any exception is shown in a message box and not rethrown.
     ''' </summary>
     Public Sub Re_Connect_Device(ByVal requestedDevice As Integer)
-        Dim ListViewSelected As New ListView
+        Dim SavedDevices As New ListView
         Dim devicesCount As Integer
         Try
             If IO.File.Exists(bluetoothDataFile) Then
 
-                ' Read the contents of the textFile into the ListViewSelected.
+                ' Read the contents of the textFile into the SavedDevices.
                 Dim readText As IO.StreamReader
                 readText = New IO.StreamReader(bluetoothDataFile)
                 Dim Line, Line1 As String
@@ -281,7 +281,7 @@ Partial Public Class MainForm
                         ' Each record is twelve lines, as written on pairing and on close: address,
                         ' name, equalizer bands 0 to 8, then channel text. Blank lines are skipped
                         ' only where a record would start; the other lines are taken as they come.
-                        Item1 = ListViewSelected.Items.Add(Line)
+                        Item1 = SavedDevices.Items.Add(Line)
                         For i = 1 To 11
                             Line1 = readText.ReadLine()
                             Item1.SubItems.Add(Line1)
@@ -290,7 +290,7 @@ Partial Public Class MainForm
                     End If
                 Loop
                 readText.Close()
-                devicesCount = ListViewSelected.Items.Count
+                devicesCount = SavedDevices.Items.Count
                 ' Get a list of available Bluetooth Radios
                 Dim Res As Integer = Discovery.EnumRadios(Radios)
                 If Not wclErrors.wclShowError(Res) Then
@@ -308,7 +308,7 @@ Partial Public Class MainForm
 
                         For i = 0 To (devicesCount - 1)
 
-                            USEDCHANNEL = ListViewSelected.Items.Item(i).SubItems(11).Text
+                            USEDCHANNEL = SavedDevices.Items.Item(i).SubItems(11).Text
 
                             ' The channel text is compared ignoring case, so "ch 3" also selects
                             ' channel 3.
@@ -347,25 +347,25 @@ Partial Public Class MainForm
                                 ' this device's Status as it was.
                                 Do
                                     ' Set the connection address
-                                    HFP(DeviceInUse).Address = ListViewSelected.Items(i).SubItems(0).Text
+                                    HFP(DeviceInUse).Address = SavedDevices.Items(i).SubItems(0).Text
                                     ' The Handsfree Client can connect either to the HandsFree Client service or to the HandsFree Audio Gateway
                                     HFP(DeviceInUse).Service = wclUUIDs.HandsfreeServiceClass_UUID
                                     Res = HFP(DeviceInUse).Connect()
                                     If 0 = Res Then
                                         LED_SetPair(USEDCHANNEL)
-                                        myDevicesInfo(DeviceInUse).address = ListViewSelected.Items(i).SubItems(0).Text
-                                        myDevicesInfo(DeviceInUse).name = ListViewSelected.Items(i).SubItems(1).Text
-                                        myDevicesInfo(DeviceInUse).channel = ListViewSelected.Items(i).SubItems(11).Text
+                                        myDevicesInfo(DeviceInUse).address = SavedDevices.Items(i).SubItems(0).Text
+                                        myDevicesInfo(DeviceInUse).name = SavedDevices.Items(i).SubItems(1).Text
+                                        myDevicesInfo(DeviceInUse).channel = SavedDevices.Items(i).SubItems(11).Text
                                         myDevicesInfo(DeviceInUse).Status = deviceStatus.Connected ' Connected
-                                        myDevicesInfo(DeviceInUse).Equalizer_band0 = ListViewSelected.Items(i).SubItems(2).Text
-                                        myDevicesInfo(DeviceInUse).Equalizer_band1 = ListViewSelected.Items(i).SubItems(3).Text
-                                        myDevicesInfo(DeviceInUse).Equalizer_band2 = ListViewSelected.Items(i).SubItems(4).Text
-                                        myDevicesInfo(DeviceInUse).Equalizer_band3 = ListViewSelected.Items(i).SubItems(5).Text
-                                        myDevicesInfo(DeviceInUse).Equalizer_band4 = ListViewSelected.Items(i).SubItems(6).Text
-                                        myDevicesInfo(DeviceInUse).Equalizer_band5 = ListViewSelected.Items(i).SubItems(7).Text
-                                        myDevicesInfo(DeviceInUse).Equalizer_band6 = ListViewSelected.Items(i).SubItems(8).Text
-                                        myDevicesInfo(DeviceInUse).Equalizer_band7 = ListViewSelected.Items(i).SubItems(9).Text
-                                        myDevicesInfo(DeviceInUse).Equalizer_band8 = ListViewSelected.Items(i).SubItems(10).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band0 = SavedDevices.Items(i).SubItems(2).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band1 = SavedDevices.Items(i).SubItems(3).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band2 = SavedDevices.Items(i).SubItems(4).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band3 = SavedDevices.Items(i).SubItems(5).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band4 = SavedDevices.Items(i).SubItems(6).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band5 = SavedDevices.Items(i).SubItems(7).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band6 = SavedDevices.Items(i).SubItems(8).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band7 = SavedDevices.Items(i).SubItems(9).Text
+                                        myDevicesInfo(DeviceInUse).Equalizer_band8 = SavedDevices.Items(i).SubItems(10).Text
 
                                         Exit Do
 

@@ -13,7 +13,7 @@ Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub ButtonSettings_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSettings.Click
+    Private Sub ButtonSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSettings.Click
         SettingsForm.ShowDialog(Me)
         ' The labels are reloaded after the dialog because the language may have changed there.
         Label8.Text = textLanguage(configuration.lang, 68)
