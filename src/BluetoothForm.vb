@@ -218,15 +218,15 @@ RetryConnect:
 
                         ' Every successful connect resets all nine bands to "20" for that slot,
                         ' replacing earlier values.
-                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band0 = CStr(20)
-                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band1 = CStr(20)
-                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band2 = CStr(20)
-                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band3 = CStr(20)
-                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band4 = CStr(20)
-                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band5 = CStr(20)
-                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band6 = CStr(20)
-                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band7 = CStr(20)
-                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band8 = CStr(20)
+                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band0 = "20"
+                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band1 = "20"
+                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band2 = "20"
+                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band3 = "20"
+                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band4 = "20"
+                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band5 = "20"
+                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band6 = "20"
+                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band7 = "20"
+                        MainForm.myDevicesInfo(MainForm.DeviceInUse).Equalizer_band8 = "20"
 
                         ' Each connected device adds twelve lines in this order: address, name,
                         ' nine equaliser bands, channel. Rows that fail or are skipped write

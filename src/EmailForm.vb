@@ -40,7 +40,6 @@ Public Class EmailForm
             client.Port = 587
             client.Credentials = New System.Net.NetworkCredential("products@mailsender.example", My.Settings.MailPassword)
             client.EnableSsl = True
-            message = New MailMessage()
             message.From = New MailAddress(Me.TextBoxFrom.Text)
             ' An empty or malformed address throws here; the Catch below shows the message.
             message.To.Add(Me.TextBoxTo.Text)

@@ -68,9 +68,6 @@ Public Class FileListForm
 
     Private Sub ButtonPlay_Click(sender As Object, e As EventArgs) Handles ButtonPlay.Click
         Dim process As System.Diagnostics.Process
-        Dim outputFilename As New System.Text.StringBuilder
-        Dim stream As Stream = Nothing
-        outputFilename = New System.Text.StringBuilder
         process = New System.Diagnostics.Process
 
         ' Set before the selection check, so Exit reconnects the headsets whenever Play was
@@ -87,10 +84,8 @@ Public Class FileListForm
                 MainForm.HFP(channel).Disconnect()
             Next
 
-            outputFilename.Append(VideoDir)
-            outputFilename.Append(ListViewFile.SelectedItems(0).Text)
 
-            process.StartInfo.FileName = outputFilename.ToString()
+            process.StartInfo.FileName = VideoDir + ListViewFile.SelectedItems(0).Text
             ' Shell execute opens the video in its associated application; Start does not wait,
             ' and Dispose does not close the player.
             process.StartInfo.UseShellExecute = True

@@ -41,7 +41,7 @@ Partial Public Class MainForm
         Dim Addr As String, Name As String, band0 As String, band1 As String, band2 As String, band3 As String
         Dim band4 As String, band5 As String, band6 As String, band7 As String, band8 As String
         Dim ListViewColumn As ListViewItem
-        Dim channel As String, It As Integer, Msg As String
+        Dim channel As String, Msg As String
         Dim res As DialogResult
         Dim i_chan As Integer
         Dim Nb_CH_Connected As Integer
@@ -217,7 +217,6 @@ Partial Public Class MainForm
                 ' Nb_CH_Connected is used as a flag, not a count. It becomes 1 as soon as any of
                 ' channels 1 to 6 is not Off.
                 Nb_CH_Connected = 0
-                It = 0
 
                 For i = 1 To MaxClients
 

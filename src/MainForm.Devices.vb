@@ -9,8 +9,6 @@ Imports ObbeLia.libZPlay
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Private randomGenerator As System.Random
-
     ''' <summary>
     ''' Closes the recording session, then merges the recorded video and audio into one file under
     ''' Videos.

@@ -30,22 +30,22 @@ Partial Class MainForm
                         LED_ConnectAudio(myDevicesInfo(DeviceInUse).channel)
                         ' A 0 point followed by a 120 point draws a full-height stroke on both
                         ' waveform plots at the moment of the switch.
-                        WaveformPlotMaster.PlotYAppend(0.0R)
-                        WaveformPlotDigital.PlotYAppend(0.0R)
-                        WaveformPlotMaster.PlotYAppend(120.0R)
-                        WaveformPlotDigital.PlotYAppend(120.0R)
+                        WaveformPlotMaster.PlotYAppend(0)
+                        WaveformPlotDigital.PlotYAppend(0)
+                        WaveformPlotMaster.PlotYAppend(120)
+                        WaveformPlotDigital.PlotYAppend(120)
                         ' Each gain is 20000 minus 1000 times the stored band value: 20 gives 0,
                         ' 25 gives -5000 and 12.5 gives 7500. All nine bands, 0..8, are set again
                         ' on every switch.
-                        player.SetEqualizerBandGain(0, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band0) * 1000)))
-                        player.SetEqualizerBandGain(1, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band1) * 1000)))
-                        player.SetEqualizerBandGain(2, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band2) * 1000)))
-                        player.SetEqualizerBandGain(3, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band3) * 1000)))
-                        player.SetEqualizerBandGain(4, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band4) * 1000)))
-                        player.SetEqualizerBandGain(5, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band5) * 1000)))
-                        player.SetEqualizerBandGain(6, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band6) * 1000)))
-                        player.SetEqualizerBandGain(7, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band7) * 1000)))
-                        player.SetEqualizerBandGain(8, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band8) * 1000)))
+                        player.SetEqualizerBandGain(0, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band0) * 1000)
+                        player.SetEqualizerBandGain(1, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band1) * 1000)
+                        player.SetEqualizerBandGain(2, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band2) * 1000)
+                        player.SetEqualizerBandGain(3, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band3) * 1000)
+                        player.SetEqualizerBandGain(4, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band4) * 1000)
+                        player.SetEqualizerBandGain(5, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band5) * 1000)
+                        player.SetEqualizerBandGain(6, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band6) * 1000)
+                        player.SetEqualizerBandGain(7, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band7) * 1000)
+                        player.SetEqualizerBandGain(8, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band8) * 1000)
                     Else
                         MessageBox.Show(textLanguage(configuration.lang, 120))
                     End If
@@ -57,19 +57,19 @@ Partial Class MainForm
                     HFP(DeviceInUse).ConnectAudio()
                     myDevicesInfo(DeviceInUse).Status = deviceStatus.Un_Mute
                     LED_ConnectAudio(myDevicesInfo(DeviceInUse).channel)
-                    WaveformPlotMaster.PlotYAppend(0.0R)
-                    WaveformPlotDigital.PlotYAppend(0.0R)
-                    WaveformPlotMaster.PlotYAppend(120.0R)
-                    WaveformPlotDigital.PlotYAppend(120.0R)
-                    player.SetEqualizerBandGain(0, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band0) * 1000)))
-                    player.SetEqualizerBandGain(1, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band1) * 1000)))
-                    player.SetEqualizerBandGain(2, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band2) * 1000)))
-                    player.SetEqualizerBandGain(3, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band3) * 1000)))
-                    player.SetEqualizerBandGain(4, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band4) * 1000)))
-                    player.SetEqualizerBandGain(5, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band5) * 1000)))
-                    player.SetEqualizerBandGain(6, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band6) * 1000)))
-                    player.SetEqualizerBandGain(7, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band7) * 1000)))
-                    player.SetEqualizerBandGain(8, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band8) * 1000)))
+                    WaveformPlotMaster.PlotYAppend(0)
+                    WaveformPlotDigital.PlotYAppend(0)
+                    WaveformPlotMaster.PlotYAppend(120)
+                    WaveformPlotDigital.PlotYAppend(120)
+                    player.SetEqualizerBandGain(0, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band0) * 1000)
+                    player.SetEqualizerBandGain(1, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band1) * 1000)
+                    player.SetEqualizerBandGain(2, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band2) * 1000)
+                    player.SetEqualizerBandGain(3, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band3) * 1000)
+                    player.SetEqualizerBandGain(4, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band4) * 1000)
+                    player.SetEqualizerBandGain(5, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band5) * 1000)
+                    player.SetEqualizerBandGain(6, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band6) * 1000)
+                    player.SetEqualizerBandGain(7, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band7) * 1000)
+                    player.SetEqualizerBandGain(8, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band8) * 1000)
                 End If
             End If
     End Sub
@@ -86,19 +86,19 @@ Partial Class MainForm
                         HFP(DeviceInUse).ConnectAudio()
                         myDevicesInfo(DeviceInUse).Status = deviceStatus.Un_Mute
                         LED_ConnectAudio(myDevicesInfo(DeviceInUse).channel)
-                        WaveformPlotMaster.PlotYAppend(0.0R)
-                        WaveformPlotDigital.PlotYAppend(0.0R)
-                        WaveformPlotMaster.PlotYAppend(120.0R)
-                        WaveformPlotDigital.PlotYAppend(120.0R)
-                        player.SetEqualizerBandGain(0, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band0) * 1000)))
-                        player.SetEqualizerBandGain(1, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band1) * 1000)))
-                        player.SetEqualizerBandGain(2, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band2) * 1000)))
-                        player.SetEqualizerBandGain(3, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band3) * 1000)))
-                        player.SetEqualizerBandGain(4, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band4) * 1000)))
-                        player.SetEqualizerBandGain(5, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band5) * 1000)))
-                        player.SetEqualizerBandGain(6, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band6) * 1000)))
-                        player.SetEqualizerBandGain(7, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band7) * 1000)))
-                        player.SetEqualizerBandGain(8, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band8) * 1000)))
+                        WaveformPlotMaster.PlotYAppend(0)
+                        WaveformPlotDigital.PlotYAppend(0)
+                        WaveformPlotMaster.PlotYAppend(120)
+                        WaveformPlotDigital.PlotYAppend(120)
+                        player.SetEqualizerBandGain(0, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band0) * 1000)
+                        player.SetEqualizerBandGain(1, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band1) * 1000)
+                        player.SetEqualizerBandGain(2, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band2) * 1000)
+                        player.SetEqualizerBandGain(3, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band3) * 1000)
+                        player.SetEqualizerBandGain(4, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band4) * 1000)
+                        player.SetEqualizerBandGain(5, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band5) * 1000)
+                        player.SetEqualizerBandGain(6, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band6) * 1000)
+                        player.SetEqualizerBandGain(7, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band7) * 1000)
+                        player.SetEqualizerBandGain(8, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band8) * 1000)
                     Else
                         MessageBox.Show(textLanguage(configuration.lang, 121))
                     End If
@@ -109,19 +109,19 @@ Partial Class MainForm
                     HFP(DeviceInUse).ConnectAudio()
                 myDevicesInfo(DeviceInUse).Status = deviceStatus.Un_Mute
                 LED_ConnectAudio(myDevicesInfo(DeviceInUse).channel)
-                WaveformPlotMaster.PlotYAppend(0.0R)
-                WaveformPlotDigital.PlotYAppend(0.0R)
-                WaveformPlotMaster.PlotYAppend(120.0R)
-                WaveformPlotDigital.PlotYAppend(120.0R)
-                player.SetEqualizerBandGain(0, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band0) * 1000)))
-                player.SetEqualizerBandGain(1, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band1) * 1000)))
-                player.SetEqualizerBandGain(2, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band2) * 1000)))
-                player.SetEqualizerBandGain(3, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band3) * 1000)))
-                player.SetEqualizerBandGain(4, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band4) * 1000)))
-                player.SetEqualizerBandGain(5, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band5) * 1000)))
-                player.SetEqualizerBandGain(6, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band6) * 1000)))
-                player.SetEqualizerBandGain(7, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band7) * 1000)))
-                player.SetEqualizerBandGain(8, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band8) * 1000)))
+                WaveformPlotMaster.PlotYAppend(0)
+                WaveformPlotDigital.PlotYAppend(0)
+                WaveformPlotMaster.PlotYAppend(120)
+                WaveformPlotDigital.PlotYAppend(120)
+                player.SetEqualizerBandGain(0, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band0) * 1000)
+                player.SetEqualizerBandGain(1, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band1) * 1000)
+                player.SetEqualizerBandGain(2, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band2) * 1000)
+                player.SetEqualizerBandGain(3, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band3) * 1000)
+                player.SetEqualizerBandGain(4, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band4) * 1000)
+                player.SetEqualizerBandGain(5, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band5) * 1000)
+                player.SetEqualizerBandGain(6, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band6) * 1000)
+                player.SetEqualizerBandGain(7, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band7) * 1000)
+                player.SetEqualizerBandGain(8, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band8) * 1000)
             End If
         End If
     End Sub
@@ -138,19 +138,19 @@ Partial Class MainForm
                         HFP(DeviceInUse).ConnectAudio()
                         myDevicesInfo(DeviceInUse).Status = deviceStatus.Un_Mute
                         LED_ConnectAudio(myDevicesInfo(DeviceInUse).channel)
-                        WaveformPlotMaster.PlotYAppend(0.0R)
-                        WaveformPlotDigital.PlotYAppend(0.0R)
-                        WaveformPlotMaster.PlotYAppend(120.0R)
-                        WaveformPlotDigital.PlotYAppend(120.0R)
-                        player.SetEqualizerBandGain(0, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band0) * 1000)))
-                        player.SetEqualizerBandGain(1, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band1) * 1000)))
-                        player.SetEqualizerBandGain(2, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band2) * 1000)))
-                        player.SetEqualizerBandGain(3, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band3) * 1000)))
-                        player.SetEqualizerBandGain(4, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band4) * 1000)))
-                        player.SetEqualizerBandGain(5, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band5) * 1000)))
-                        player.SetEqualizerBandGain(6, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band6) * 1000)))
-                        player.SetEqualizerBandGain(7, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band7) * 1000)))
-                        player.SetEqualizerBandGain(8, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band8) * 1000)))
+                        WaveformPlotMaster.PlotYAppend(0)
+                        WaveformPlotDigital.PlotYAppend(0)
+                        WaveformPlotMaster.PlotYAppend(120)
+                        WaveformPlotDigital.PlotYAppend(120)
+                        player.SetEqualizerBandGain(0, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band0) * 1000)
+                        player.SetEqualizerBandGain(1, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band1) * 1000)
+                        player.SetEqualizerBandGain(2, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band2) * 1000)
+                        player.SetEqualizerBandGain(3, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band3) * 1000)
+                        player.SetEqualizerBandGain(4, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band4) * 1000)
+                        player.SetEqualizerBandGain(5, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band5) * 1000)
+                        player.SetEqualizerBandGain(6, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band6) * 1000)
+                        player.SetEqualizerBandGain(7, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band7) * 1000)
+                        player.SetEqualizerBandGain(8, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band8) * 1000)
                     Else
                         MessageBox.Show(textLanguage(configuration.lang, 122))
                     End If
@@ -161,19 +161,19 @@ Partial Class MainForm
                     HFP(DeviceInUse).ConnectAudio()
                 myDevicesInfo(DeviceInUse).Status = deviceStatus.Un_Mute
                 LED_ConnectAudio(myDevicesInfo(DeviceInUse).channel)
-                WaveformPlotMaster.PlotYAppend(0.0R)
-                WaveformPlotDigital.PlotYAppend(0.0R)
-                WaveformPlotMaster.PlotYAppend(120.0R)
-                WaveformPlotDigital.PlotYAppend(120.0R)
-                player.SetEqualizerBandGain(0, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band0) * 1000)))
-                player.SetEqualizerBandGain(1, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band1) * 1000)))
-                player.SetEqualizerBandGain(2, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band2) * 1000)))
-                player.SetEqualizerBandGain(3, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band3) * 1000)))
-                player.SetEqualizerBandGain(4, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band4) * 1000)))
-                player.SetEqualizerBandGain(5, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band5) * 1000)))
-                player.SetEqualizerBandGain(6, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band6) * 1000)))
-                player.SetEqualizerBandGain(7, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band7) * 1000)))
-                player.SetEqualizerBandGain(8, CInt(20000 - (CDbl(myDevicesInfo(DeviceInUse).Equalizer_band8) * 1000)))
+                WaveformPlotMaster.PlotYAppend(0)
+                WaveformPlotDigital.PlotYAppend(0)
+                WaveformPlotMaster.PlotYAppend(120)
+                WaveformPlotDigital.PlotYAppend(120)
+                player.SetEqualizerBandGain(0, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band0) * 1000)
+                player.SetEqualizerBandGain(1, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band1) * 1000)
+                player.SetEqualizerBandGain(2, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band2) * 1000)
+                player.SetEqualizerBandGain(3, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band3) * 1000)
+                player.SetEqualizerBandGain(4, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band4) * 1000)
+                player.SetEqualizerBandGain(5, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band5) * 1000)
+                player.SetEqualizerBandGain(6, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band6) * 1000)
+                player.SetEqualizerBandGain(7, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band7) * 1000)
+                player.SetEqualizerBandGain(8, 20000 - CDbl(myDevicesInfo(DeviceInUse).Equalizer_band8) * 1000)
             End If
         End If
     End Sub
@@ -193,10 +193,10 @@ Partial Class MainForm
                 HFP(DeviceInUse).ConnectAudio()
                 myDevicesInfo(DeviceInUse).Status = deviceStatus.Un_Mute
                 LED_ConnectAudio(myDevicesInfo(DeviceInUse).channel)
-                WaveformPlotMaster.PlotYAppend(0.0R)
-                WaveformPlotDigital.PlotYAppend(0.0R)
-                WaveformPlotMaster.PlotYAppend(120.0R)
-                WaveformPlotDigital.PlotYAppend(120.0R)
+                WaveformPlotMaster.PlotYAppend(0)
+                WaveformPlotDigital.PlotYAppend(0)
+                WaveformPlotMaster.PlotYAppend(120)
+                WaveformPlotDigital.PlotYAppend(120)
             End If
         End If
     End Sub
@@ -209,11 +209,9 @@ Partial Class MainForm
         Dim AveragReadingSUM As Integer = 0
         Dim l As Integer = 0
         Dim r As Integer = 0
-        Dim Prevavg As Integer
         Dim pointer As Integer
         Dim Average As Integer
         Dim peakDb As Integer
-        Dim randomValue As New System.Random()
         Dim i As Integer
         pointer = 0
         AveragReadingMAX = 0
@@ -283,8 +281,6 @@ Partial Class MainForm
         PictureBoxFFT.Refresh()
         ' Waterfall
 
-        Prevavg = ComboBoxGraph.SelectedIndex
-        Static randomObject As New Random()
         ' All 513 entries, 0 through 512, get the same Average, so each waterfall row is flat.
         ' waterfallArray needs an upper bound of at least 512.
         For i = 0 To 512 Step 1
@@ -427,10 +423,10 @@ Partial Class MainForm
                         HFP(DeviceInUse).ConnectAudio()
                         myDevicesInfo(DeviceInUse).Status = deviceStatus.Un_Mute
                         LED_ConnectAudio(myDevicesInfo(DeviceInUse).channel)
-                        WaveformPlotMaster.PlotYAppend(0.0R)
-                        WaveformPlotDigital.PlotYAppend(0.0R)
-                        WaveformPlotMaster.PlotYAppend(120.0R)
-                        WaveformPlotDigital.PlotYAppend(120.0R)
+                        WaveformPlotMaster.PlotYAppend(0)
+                        WaveformPlotDigital.PlotYAppend(0)
+                        WaveformPlotMaster.PlotYAppend(120)
+                        WaveformPlotDigital.PlotYAppend(120)
                     Else
                         MessageBox.Show(textLanguage(configuration.lang, 98))
                     End If
@@ -441,10 +437,10 @@ Partial Class MainForm
                     HFP(DeviceInUse).ConnectAudio()
                     myDevicesInfo(DeviceInUse).Status = deviceStatus.Un_Mute
                     LED_ConnectAudio(myDevicesInfo(DeviceInUse).channel)
-                    WaveformPlotMaster.PlotYAppend(0.0R)
-                    WaveformPlotDigital.PlotYAppend(0.0R)
-                    WaveformPlotMaster.PlotYAppend(120.0R)
-                    WaveformPlotDigital.PlotYAppend(120.0R)
+                    WaveformPlotMaster.PlotYAppend(0)
+                    WaveformPlotDigital.PlotYAppend(0)
+                    WaveformPlotMaster.PlotYAppend(120)
+                    WaveformPlotDigital.PlotYAppend(120)
                 End If
         End If
     End Sub

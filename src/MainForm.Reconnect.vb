@@ -296,7 +296,7 @@ Partial Public Class MainForm
                 If Not wclErrors.wclShowError(Res) Then
 
                     ' No radio and an empty saved list both show text 90.
-                    If CULng(Radios.Count) = 0 Then
+                    If Radios.Count = 0 Then
                         MessageBox.Show(textLanguage(configuration.lang, 90))
                     ElseIf devicesCount = 0 Then
                         MessageBox.Show(textLanguage(configuration.lang, 90))

@@ -56,7 +56,7 @@ Partial Public Class MainForm
     Friend WithEvents TextBoxDateTime As System.Windows.Forms.TextBox
 
 #End Region
-    Dim NewFile As Object
+    Dim NewFile As String
     Public AvgvalTotalMAX As Integer
     ''' <summary>
     ''' Six matches the six channel LEDs, channel radio buttons and location strings declared on

@@ -169,7 +169,6 @@ Partial Public Class MainForm
     Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
 
-            Dim ch As System.Text.Encoding = System.Text.Encoding.ASCII
             Dim BookCount As Integer = 1
 
             Using MyReader1 As FileIO.TextFieldParser = New FileIO.TextFieldParser(languageFile, System.Text.Encoding.UTF7)
@@ -232,9 +231,6 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub ButtonNormalize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNormalize.Click
-        Dim leftVol As Integer = 0
-        Dim rightVol As Integer = 0
-
         If NormalizeBtn = False Then
             'On
             NormalizeBtn = True

@@ -1,7 +1,6 @@
 Public Class OutputForm
     Private Sub ButtonOK_Click(sender As System.Object, e As System.EventArgs) Handles ButtonOK.Click
-        Dim selectedDevice As Integer = -1
-        selectedDevice = ComboBoxOutPutDevice.SelectedIndex
+        Dim selectedDevice As Integer = ComboBoxOutPutDevice.SelectedIndex
         ' Written even when -1, before the check below.
         MainForm.SelectedOutputDevice = selectedDevice
 

@@ -99,15 +99,12 @@ Public Class SettingsForm
     Private Sub ButtonInfo_Click(sender As Object, e As EventArgs) Handles ButtonInfo.Click
 
 
-        Dim myStream As Stream = Nothing
-        Dim myStringBuilder As StringBuilder = New StringBuilder()
         Dim myProcess As System.Diagnostics.Process = New System.Diagnostics.Process()
 
         ' The relative name is opened through the shell with the program associated with the file
         ' type. When Process.Start throws, as it does for a file missing from the working
         ' directory, its message is shown.
-        myStringBuilder.Append("info.html")
-        myProcess.StartInfo.FileName = myStringBuilder.ToString()
+        myProcess.StartInfo.FileName = "info.html"
         myProcess.StartInfo.UseShellExecute = True
         myProcess.StartInfo.RedirectStandardOutput = False
 
@@ -121,13 +118,10 @@ Public Class SettingsForm
     End Sub
     Private Sub ButtonHelp_Click(sender As Object, e As EventArgs) Handles ButtonHelp.Click
 
-        Dim myStream As Stream = Nothing
-        Dim myStringBuilder As StringBuilder = New StringBuilder()
         Dim myProcess As System.Diagnostics.Process = New System.Diagnostics.Process()
 
         ' The relative name is resolved and opened the same way as info.html.
-        myStringBuilder.Append("help.mht")
-        myProcess.StartInfo.FileName = myStringBuilder.ToString()
+        myProcess.StartInfo.FileName = "help.mht"
         myProcess.StartInfo.UseShellExecute = True
         myProcess.StartInfo.RedirectStandardOutput = False
 
