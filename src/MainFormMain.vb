@@ -1,10 +1,6 @@
 Imports System.IO
 Imports wcl
-Imports ObbeLia.SearchTypes
-Imports ObbeLia.ServiceTypes
-Imports ObbeLia.DeviceClasses
 Imports ObbeLia.libZPlay
-Imports ObbeLia.libZPlay.Consts
 Imports System.Data.Sql
 Imports System.Data.SqlClient
 Imports System.Threading
