@@ -74,7 +74,7 @@ Public Class EqualizerForm
     ''' slide position with pos = (20000 - gain) / 1000. Example: gain -5000 gives 25, gain 0 gives
     ''' 20, the middle. Only gains from -20000 to 20000 fall inside the 0 to 40 range of the slides.
     ''' </summary>
-    Private Sub EquilizerForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub EqualizerForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' CInt rounds halves to even, so a gain of 2500 gives 17.5 and then 18. A gain that is not
         ' a multiple of 1000 is shown rounded.
         Dim b0 As Integer = CInt((20000 - MainForm.player.GetEqualizerBandGain(0)) / 1000)
