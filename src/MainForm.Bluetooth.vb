@@ -40,7 +40,7 @@ Partial Public Class MainForm
         Dim MyReader As StreamReader
         Dim Addr As String, Name As String, band0 As String, band1 As String, band2 As String, band3 As String
         Dim band4 As String, band5 As String, band6 As String, band7 As String, band8 As String
-        Dim ListViewColumn As ListViewItem
+        Dim Item As ListViewItem
         Dim channel As String, Msg As String
         Dim res As DialogResult
         Dim i_chan As Integer
@@ -60,33 +60,33 @@ Partial Public Class MainForm
                     Addr = MyReader.ReadLine
                     If Addr Is Nothing Then Exit Do
                     If 0 <> String.Compare(Addr, "", True) Then
-                        ListViewColumn = SavedDevices.Items.Add(Addr)
+                        Item = SavedDevices.Items.Add(Addr)
                         Name = MyReader.ReadLine
-                        ListViewColumn.SubItems.Add(Name)
+                        Item.SubItems.Add(Name)
 
                         band0 = MyReader.ReadLine
-                        ListViewColumn.SubItems.Add(band0)
+                        Item.SubItems.Add(band0)
                         band1 = MyReader.ReadLine
-                        ListViewColumn.SubItems.Add(band1)
+                        Item.SubItems.Add(band1)
 
                         band2 = MyReader.ReadLine
-                        ListViewColumn.SubItems.Add(band2)
+                        Item.SubItems.Add(band2)
                         band3 = MyReader.ReadLine
-                        ListViewColumn.SubItems.Add(band3)
+                        Item.SubItems.Add(band3)
 
                         band4 = MyReader.ReadLine
-                        ListViewColumn.SubItems.Add(band4)
+                        Item.SubItems.Add(band4)
                         band5 = MyReader.ReadLine
-                        ListViewColumn.SubItems.Add(band5)
+                        Item.SubItems.Add(band5)
 
                         band6 = MyReader.ReadLine
-                        ListViewColumn.SubItems.Add(band6)
+                        Item.SubItems.Add(band6)
                         band7 = MyReader.ReadLine
-                        ListViewColumn.SubItems.Add(band7)
+                        Item.SubItems.Add(band7)
 
                         band8 = MyReader.ReadLine
-                        ListViewColumn.SubItems.Add(band8)
-                        ListViewColumn.SubItems.Add(MyReader.ReadLine) ' channel 
+                        Item.SubItems.Add(band8)
+                        Item.SubItems.Add(MyReader.ReadLine) ' channel 
                     End If
                 Loop
                 MyReader.Close()

@@ -451,13 +451,11 @@ Partial Public Class MainForm
     ''' reconnects.
     ''' </summary>
     Public Sub Check_OnDisconnect()
-        Dim StateClient As Integer
         Dim USEDCHANNEL As String
 
         For i = 1 To MaxClients
             USEDCHANNEL = ""
-            ' Check the connection state
-            StateClient = HFP(i).State ' 0 - stDisconnected, 1 - stResolving, 2 - stConnecting, 3 - stConnected, 4 - stDisconnecting
+            ' Check the connection state: 0 - stDisconnected, 1 - stResolving, 2 - stConnecting, 3 - stConnected, 4 - stDisconnecting
             If ((myDevicesInfo(i).Status <> deviceStatus.Off) AndAlso (HFP(i).State = 0)) Then
                 If (i = 1) Then USEDCHANNEL = "CH 1"
                 If (i = 2) Then USEDCHANNEL = "CH 2"
