@@ -54,8 +54,8 @@ Partial Public Class MainForm
 
 
                 ' Each record is a run of 12 lines: address, name, nine band lines, then the
-                ' channel label. Blank lines between records are
-                ' skipped. The loop ends when ReadLine returns Nothing.
+                ' channel label. Blank lines between records are skipped. The loop ends when
+                ' ReadLine returns Nothing.
                 Do  'Ajoute dans liste les devices trouves dans le data file precedemment sauve
                     Addr = MyReader.ReadLine
                     If Addr Is Nothing Then Exit Do
